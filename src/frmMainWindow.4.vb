@@ -1,0 +1,713 @@
+Imports Microsoft.Win32
+Imports System.Drawing.Imaging
+Imports System.ComponentModel
+
+Partial Public Class frmMainWindow
+    Inherits System.Windows.Forms.Form
+
+#Region " On Window Load & Closing"
+    Private Sub MainWindow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.Program Icon.ico"))
+        Me.MinimumSize = New System.Drawing.Size(New System.Drawing.Point(576, 542))
+        ' The custom panel replaces the third status bar panel, so the status bar must already
+        ' have at least three panels.
+        CustomStatusBarPanel = New CustomStatusBarPanel(StatusBar)
+        StatusBar.Panels(2) = CustomStatusBarPanel
+
+        lblErrorText.Text = "Please, select one or more images that use the same setting." & vbCrLf & "You may also choose a new setting for the selected images." & vbCrLf & vbCrLf & "If you have selected multiple images that use the Custom setting," & vbCrLf & "make sure that they contain the exact same settings..."
+
+        ' The welcome dialog is shown once. The flag is saved as the string "False" only after the
+        ' dialog has closed.
+        If RegistryFunctions.LoadSetting("FirstTime", True, "Software\Image Converter & Resizer\Settings", False) = True Then
+            Dim wndWelcome As New frmWelcome
+            wndWelcome.ShowDialog(Me)
+            RegistryFunctions.SaveSetting("FirstTime", "False", 0, "", "Software\Image Converter & Resizer\Settings", False, False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Deletes every file in the per-user data folder except icr.conf, which holds the trial
+    ''' counter. Deleting it would block processing: with the file gone and pSize already in the
+    ''' registry, cmdProcess_Click treats the trial as expired. Errors are swallowed, such as a
+    ''' missing folder or a locked file, so the window still closes. A failure part-way through the
+    ''' loop leaves the remaining files in place.
+    ''' </summary>
+    Private Sub frmMainWindow_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+        Try
+            Dim sTempFileDir As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
+            Dim sTempFiles() As IO.FileInfo = sTempFileDir.GetFiles
+            Dim i As Integer
+            For i = 0 To sTempFiles.Length - 1
+                If sTempFiles(i).Name <> "icr.conf" Then sTempFiles(i).Delete()
+            Next
+        Catch
+            'Do Nothing
+        End Try
+    End Sub
+#End Region
+
+#Region "Menu Functions"
+#Region "File Menu"
+    Private Sub mnuFile_Popup(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile.Popup
+        ' This compares against the same placeholder title set by New List. An untitled list has
+        ' no file yet, so only Save As is available.
+        If CurrentList = "<Untitled List>" Then
+            mnuFile_SaveList.Enabled = False
+        Else
+            mnuFile_SaveList.Enabled = True
+        End If
+    End Sub
+
+    Public Sub mnuFile_NewList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_NewList.Click
+        ' Style 32 + 4 is a question icon with Yes/No buttons. Answering No leaves the list and
+        ' its title unchanged.
+        If MsgBox("Are you sure you would like to create a new list?", 32 + 4) = MsgBoxResult.No Then Exit Sub
+        ListviewFunctions.ClearList(False)
+        CurrentList = "<Untitled List>"
+        Me.Text = "Image Converter & Resizer - " & CurrentList
+    End Sub
+
+    Private Sub mnuFile_OpenList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_OpenList.Click
+        ListviewFunctions.OpenList()
+    End Sub
+
+    Private Sub mnuFile_SaveList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_SaveList.Click
+        ListviewFunctions.SaveList(False)
+    End Sub
+
+    Private Sub mnuFile_OpenSaveListAs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_SaveListAs.Click
+        ListviewFunctions.SaveList(True)
+    End Sub
+#End Region
+
+#Region "Edit Menu"
+    Private Sub mnuEdit_SelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEdit_SelectAll.Click
+        Dim i As Integer
+        For i = 0 To lvwImages.Items.Count - 1
+            lvwImages.Items(i).Selected = True
+        Next
+    End Sub
+
+    Private Sub mnuEdit_InvertSelection_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEdit_InvertSelection.Click
+        Dim i As Integer
+        For i = 0 To lvwImages.Items.Count - 1
+            If lvwImages.Items(i).Selected Then lvwImages.Items(i).Selected = False Else lvwImages.Items(i).Selected = True
+        Next
+    End Sub
+#End Region
+
+#Region "Help Menu"
+    Private Sub mnuHelp_TipsAndTricks_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_TipsAndTricks.Click
+        Dim wndTipsAndTricks As New frmTipsAndTricks
+        wndTipsAndTricks.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuHelp_Register_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_Register.Click
+        Dim wndRegister As New frmRegister
+        wndRegister.ShowDialog()
+    End Sub
+
+    Private Sub mnuHelp_CheckForUpdate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_CheckForUpdate.Click
+        If MsgBox("You will be directed to our website, where you can find the latest version information." & vbCrLf & "Please, make sure that you are connected to the internet." & vbCrLf & vbCrLf & "Click the ""Ok"" button to visit our website, or click the ""Cancel"" button to close this dialog.", 32 + 1, "Check for Update") = MsgBoxResult.Ok Then
+            'Load website here!
+            Process.Start("http://www.velsator.example/?page=icr.update&version=1.2")
+        End If
+    End Sub
+
+    Private Sub mnuHelp_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp_About.Click
+        Dim wndAbout As New frmAbout
+        wndAbout.ShowDialog()
+    End Sub
+#End Region
+#End Region
+
+#Region "Default/Custom Options"
+    Private Sub optDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optDefault.Click, mnuListContextMenu_UseSetting_Default.Click
+        ' The click has already checked the option, so it is unchecked again when nothing is
+        ' selected.
+        If lvwImages.SelectedIndices.Count = 0 Then MsgBox("Please, select one or more images first.", MsgBoxStyle.Exclamation) : optDefault.Checked = False : Exit Sub
+        optDefault.Checked = True
+        Dim i As Integer
+        For i = 0 To lvwImages.SelectedItems.Count - 1
+            lvwImages.Items.Item(lvwImages.SelectedItems(i).Index).SubItems(1).Text = "Default"
+            ' ImageProfilesList is indexed in step with the list view items. The sub-item text and
+            ' the profile must be updated together, or the GUI and the saved settings disagree.
+            ImageProfilesList.Item(lvwImages.SelectedItems(i).Index) = DefaultProfile.GetInstance
+        Next
+        UpdateGUI.UpdateAll()
+    End Sub
+
+    Public Sub optCustom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCustom.Click, mnuListContextMenu_UseSetting_Custom.Click
+        If lvwImages.SelectedIndices.Count = 0 Then MsgBox("Please, select one or more images first.", MsgBoxStyle.Exclamation) : optCustom.Checked = False : Exit Sub
+
+        optCustom.Checked = True
+        Dim i As Integer
+        For i = 0 To lvwImages.SelectedItems.Count - 1
+            lvwImages.Items.Item(lvwImages.SelectedItems(i).Index).SubItems(1).Text = "Custom"
+            ' Each selected image gets its own new CustomProfile. Any custom values it had before
+            ' are discarded, and the images do not share settings afterwards.
+            ImageProfilesList.Item(lvwImages.SelectedItems(i).Index) = New CustomProfile()
+        Next
+        UpdateGUI.UpdateAll()
+    End Sub
+#End Region
+
+#Region "lvwImages"
+    ''' <summary>
+    ''' Both options are shown only when every selected item has the same setting text. A mixed
+    ''' selection clears both options so that no single profile is shown as current.
+    ''' </summary>
+    Private Sub lvwImages_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwImages.SelectedIndexChanged
+        Dim i As Integer
+        Dim lviEachItem As String = ""
+        Dim lviDifferentSettings As Boolean = False
+
+        ' An empty selection clears both options and still refreshes the panels, so they stop
+        ' showing the last image's values.
+        If lvwImages.SelectedIndices.Count = 0 Then
+            optDefault.Checked = False
+            optCustom.Checked = False
+            UpdateGUI.UpdateAll()
+            Exit Sub
+        End If
+
+        'Load Profile Settings
+        For i = 0 To lvwImages.SelectedItems.Count - 1
+            If lviEachItem = "" Then lviEachItem = lvwImages.SelectedItems(i).SubItems(1).Text
+            If lvwImages.SelectedItems(i).SubItems(1).Text <> lviEachItem Then
+                lviDifferentSettings = True
+            End If
+        Next
+
+        If lviDifferentSettings = True Then
+            optDefault.Checked = False
+            optCustom.Checked = False
+        ElseIf lviDifferentSettings = False And lviEachItem = "Custom" Then
+            optDefault.Checked = False
+            optCustom.Checked = True
+        ElseIf lviDifferentSettings = False And lviEachItem = "Default" Then
+            optDefault.Checked = True
+            optCustom.Checked = False
+        End If
+        UpdateGUI.UpdateAll()
+    End Sub
+
+    Private Sub lvwImages_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwImages.DoubleClick
+        cmdPreview_Click(Nothing, EventArgs.Empty)
+    End Sub
+
+    Private Sub lvwImages_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwImages.KeyDown
+        ' Key code 46 is the Delete key.
+        If e.KeyCode = 46 Then ListviewFunctions.RemoveItems()
+    End Sub
+
+    Private Sub lvwImages_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvwImages.DragEnter
+        ' Only file drops get the Copy effect. Any other data keeps the default None effect, so
+        ' DragDrop is not raised for it.
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = DragDropEffects.Copy
+        End If
+    End Sub
+
+    Private Sub lvwImages_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvwImages.DragDrop
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            Dim todrop() As String
+            todrop = e.Data.GetData(DataFormats.FileDrop)
+            ListviewFunctions.AddFiles(todrop)
+        End If
+    End Sub
+#End Region
+
+#Region "lvwImages - Context Menu"
+    Private Sub mnuListContextMenu_UseSetting_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuListContextMenu_UseSetting.Popup
+        ' This disables whichever setting the current selection already uses. With a mixed
+        ' selection both options are cleared, so both entries stay enabled.
+        mnuListContextMenu_UseSetting_Default.Enabled = Not optDefault.Checked
+        mnuListContextMenu_UseSetting_Custom.Enabled = Not optCustom.Checked
+    End Sub
+#End Region
+
+#Region "cmdAdd - Context Menu"
+    Private Sub cmdAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+        AddContextMenu.Show(cmdAdd, New Point(0, 0))
+    End Sub
+
+    Private Sub cmdAdd_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdAdd.MouseDown
+        cmdAdd.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.AddButton.Pressed.bmp"))
+    End Sub
+    Private Sub cmdAdd_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAdd.MouseLeave
+        cmdAdd.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.AddButton.bmp"))
+    End Sub
+
+    Private Sub AddContextMenu_AddFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddContextMenu_AddFiles.Click, mnuFile_AddFiles_AddFiles.Click
+        ListviewFunctions.AddFiles(Nothing)
+    End Sub
+
+    Private Sub AddContextMenu_AddDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddContextMenu_AddDirectory.Click, mnuFile_AddFiles_AddDirectory.Click
+        ListviewFunctions.AddDirectory()
+    End Sub
+
+    Private Sub AddContextMenu_FromClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddContextMenu_FromClipboard.Click, mnuFile_AddFiles_FromClipboard.Click
+        ListviewFunctions.FromClipboard()
+    End Sub
+#End Region
+
+#Region "cmdDel - Context Menu"
+    Private Sub cmdDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDel.Click
+        ListviewFunctions.RemoveItems()
+    End Sub
+
+    Private Sub cmdDel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdDel.MouseDown
+        cmdDel.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.DelButton.Pressed.bmp"))
+        ' A right-button press opens the remove menu. A left click falls through to cmdDel_Click,
+        ' which removes the selected items directly.
+        If e.Button = MouseButtons.Right Then
+            RemoveContextMenu.Show(cmdDel, New Point(0, 0))
+        End If
+    End Sub
+    Private Sub cmdDel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDel.MouseLeave
+        cmdDel.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.DelButton.bmp"))
+    End Sub
+    Private Sub cmdDel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdDel.MouseUp
+        ' Restores the normal image after the pressed one was shown in MouseDown. MouseLeave does
+        ' the same in case the button is released elsewhere.
+        cmdDel.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.DelButton.bmp"))
+    End Sub
+
+    Private Sub RemoveContextMenu_RemoveItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveContextMenu_RemoveItems.Click, mnuEdit_RemoveItems_RemoveItems.Click, mnuListContextMenu_RemoveItems.Click
+        ListviewFunctions.RemoveItems()
+    End Sub
+
+    Private Sub RemoveContextMenu_ClearList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveContextMenu_ClearList.Click, mnuEdit_RemoveItems_ClearList.Click
+        ListviewFunctions.ClearList(True)
+    End Sub
+#End Region
+
+#Region "Preview"
+    Private Sub cmdPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPreview.Click, mnuView_Preview.Click, mnuListContextMenu_Preview.Click
+        ' Errors are suppressed for the whole method. Only the first selected item is previewed,
+        ' and it is passed by its list index.
+        On Error Resume Next
+        If lvwImages.SelectedIndices.Count = 0 Then Exit Sub
+        Dim wndPreview As New frmPreview(Me, lvwImages.Items.Item(lvwImages.SelectedIndices(0)).Index)
+
+        wndPreview.ShowDialog()
+    End Sub
+
+    Private Sub cmdPreview_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdPreview.MouseDown
+        cmdPreview.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PreviewButton.Pressed.bmp"))
+    End Sub
+    Private Sub cmdPreview_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPreview.MouseLeave
+        cmdPreview.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PreviewButton.bmp"))
+    End Sub
+    Private Sub cmdPreview_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdPreview.MouseUp
+        cmdPreview.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PreviewButton.bmp"))
+    End Sub
+#End Region
+
+#Region "Image Properties"
+    Private Sub cmdInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdInfo.Click, mnuView_FileProperties.Click, mnuListContextMenu_FileProperties.Click
+        ListviewFunctions.ShowFileProperties()
+    End Sub
+
+    Private Sub cmdInfo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdInfo.MouseDown
+        cmdInfo.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PropertiesButton.Pressed.bmp"))
+    End Sub
+    Private Sub cmdInfo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdInfo.MouseLeave
+        cmdInfo.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PropertiesButton.bmp"))
+    End Sub
+    Private Sub cmdInfo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdInfo.MouseUp
+        cmdInfo.Image = New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.PropertiesButton.bmp"))
+    End Sub
+#End Region
+
+#Region "Convert"
+    Private Sub cmdConvert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdConvert.Click
+        UpdateGUI.ChangeViewMode("Convert")
+    End Sub
+#End Region
+
+#Region "Resize"
+    Private Sub cmdResize_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdResize.Click
+        UpdateGUI.ChangeViewMode("Resize")
+
+        ' The tip appears once, and only if ChangeViewMode actually left the resize panel visible.
+        If RegistryFunctions.LoadSetting("TIP_Resize", True, "Software\Image Converter & Resizer\Settings", False) = True And pnlResize.Visible = True Then
+            MsgBox("To retain the proportions of your image, you can enable the ""Constrain Proportions"" option." & vbCrLf & "You can enable this option by clicking on the ""Settings"" button." & vbCrLf & vbCrLf & "With this feature you can either specify the height or width of your image." & vbCrLf & "The other one will be calculated automatically.", 64, "TIP: Constrain Proportions")
+            RegistryFunctions.SaveSetting("TIP_Resize", "False", 0, "", "Software\Image Converter & Resizer\Settings", False, False)
+        End If
+    End Sub
+
+#End Region
+
+#Region "Rename"
+    Private Sub cmdRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRename.Click
+        UpdateGUI.ChangeViewMode("Rename")
+    End Sub
+#End Region
+
+#Region "Filters"
+    Private Sub cmdFilters_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFilters.Click
+        UpdateGUI.ChangeViewMode("Filters")
+    End Sub
+#End Region
+
+#Region "Convert Image"
+#Region "Convert Image - Settings"
+    Private Sub chkConvertImage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkConvertImage.CheckedChanged
+        ' Every settings change is written to the profiles of all selected images before the panel
+        ' is refreshed from them.
+        SaveSettings.SaveConvertSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateConvertGUI()
+    End Sub
+
+    Private Sub cmbOutputFormat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbOutputFormat.SelectedIndexChanged
+        SaveSettings.SaveConvertSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateConvertGUI()
+    End Sub
+#End Region
+
+#Region "Convert Image - Rest"
+
+#Region "Use Default Settings"
+    Private Sub chkObtainConvertSettingsFromDefaults_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkObtainConvertSettingsFromDefaults.CheckedChanged
+        SaveSettings.SaveConvertSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateConvertGUI()
+    End Sub
+#End Region
+
+#Region "cmdConvertSettings"
+    Private Sub cmdConvertSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdConvertSettings.Click
+        Dim wndConvertSettings As New frmConvertSettings(Me)
+        wndConvertSettings.ShowDialog()
+    End Sub
+#End Region
+
+#End Region
+#End Region
+
+#Region "Resize Image"
+#Region "Resize Image - Settings"
+    Private Sub chkResizeImage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkResizeImage.CheckedChanged
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateResizeGUI("chkResizeImage_CheckedChanged")
+    End Sub
+
+    Private Sub cmbUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbUnits.SelectedIndexChanged
+        ' The unit change is saved but the panel is not refreshed.
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+    End Sub
+
+#Region "lnkSelectPredefinedSize"
+    Private Sub lnkSelectPredefinedSize_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSelectPredefinedSize.LinkClicked
+        Dim wndPredefinedSize As New frmPredefinedSize(Me)
+        wndPredefinedSize.ShowDialog()
+    End Sub
+#End Region
+
+#Region "txtWidth/txtHeight"
+    Private Sub txtWidth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtWidth.TextChanged
+        ' Text changes save on every keystroke, so partial input such as an empty box is written
+        ' to the selected profiles.
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+    End Sub
+
+    Private Sub txtHeight_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHeight.TextChanged
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+    End Sub
+#End Region
+
+#Region "Constrain Proportions"
+    Private Sub optDefineWidthOnly_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDefineWidthOnly.CheckedChanged
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateResizeGUI("optDefineWidthOnly_CheckedChanged")
+        ' The notice wording and position follow whichever dimension the user still enters.
+        lblContrainProportionsNotice.Text = "The height will be determined automatically."
+        lblContrainProportionsNotice.Top = 87
+    End Sub
+
+    Private Sub optDefineHeightOnly_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDefineHeightOnly.CheckedChanged
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateResizeGUI("optDefineHeightOnly_CheckedChanged")
+        lblContrainProportionsNotice.Text = "The width will be determined automatically."
+        lblContrainProportionsNotice.Top = 60
+    End Sub
+#End Region
+
+#End Region
+
+#Region "Resize Image - Rest"
+#Region "Use Default Settings"
+    Private Sub chkObtainResizeSettingsFromDefaults_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkObtainResizeSettingsFromDefaults.CheckedChanged
+        'When a setting has been changed, a rechecking of ALL settings MUST be performed.
+        SaveSettings.SaveResizeSettings(lvwImages.SelectedIndices, Nothing)
+        UpdateGUI.UpdateResizeGUI("chkObtainResizeSettingsFromDefaults_CheckedChanged")
+    End Sub
+#End Region
+
+#Region "cmdResizeSettings"
+    Private Sub cmdResizeSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdResizeSettings.Click
+        Dim wndResizeSettings As New frmResizeSettings(Me)
+        wndResizeSettings.ShowDialog()
+
+        ' Refreshes after the dialog closes, because the settings dialog can change what the
+        ' resize panel shows.
+        UpdateGUI.UpdateResizeGUI("cmdResizeSettings_Click")
+    End Sub
+#End Region
+
+#End Region
+#End Region
+
+#Region "Rename Image"
+#Region "Output Filename"
+    Private Sub chkOverwriteExistingImage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOverwriteExistingImage.CheckedChanged
+        SaveSettings.SaveRenameSettings(lvwImages.SelectedIndices)
+        UpdateGUI.UpdateRenameGUI("chkOverwriteExistingImage_CheckedChanged")
+    End Sub
+
+    Private Sub hlpRename_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles hlpRename.LinkClicked
+        ' mk:@MSITStore addresses a page inside the compiled help file. The page path needs %20
+        ' for spaces, and the .chm file is expected next to the executable.
+        Dim wndHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Output%20Files.htm")
+        wndHelp.ShowDialog(Me)
+    End Sub
+#End Region
+
+#Region "Location"
+    Private Sub txtLocation_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLocation.TextChanged
+        SaveSettings.SaveRenameSettings(lvwImages.SelectedIndices)
+    End Sub
+#Region "cmdChooseLocation"
+    Private Sub cmdChooseLocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdChooseLocation.Click
+        ChooseLocationContextMenu.Show(cmdChooseLocation, New Point(0, 0))
+    End Sub
+
+    Private Sub mnuChooseLocationContextMenu_OriginalImageLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChooseLocationContextMenu_OriginalImageLocation.Click
+        ' This is stored as a literal token, not a path, so the output folder follows each image's
+        ' own location.
+        txtLocation.Text = "%OriginalLocation%"
+    End Sub
+#End Region
+
+    Private Sub mnuChooseLocationContextMenu_ChooseDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChooseLocationContextMenu_ChooseDirectory.Click
+        FolderBrowserDialog.Description = "Choose Output Directory"
+        ' If the dialog is cancelled, the current location text is kept.
+        If Not FolderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK Then Exit Sub
+        txtLocation.Text = FolderBrowserDialog.SelectedPath
+    End Sub
+#End Region
+
+#Region "Filename"
+    Private Sub txtFilename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFilename.TextChanged
+        SaveSettings.SaveRenameSettings(lvwImages.SelectedIndices)
+    End Sub
+#End Region
+
+#Region "Use Default Settings"
+    Private Sub chkObtainRenameSettingsFromDefaults_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkObtainRenameSettingsFromDefaults.CheckedChanged
+        SaveSettings.SaveRenameSettings(lvwImages.SelectedIndices)
+        UpdateGUI.UpdateRenameGUI("chkObtainRenameSettingsFromDefaults_CheckedChanged")
+    End Sub
+#End Region
+
+#End Region
+
+#Region "Filters"
+#Region "Apply Filters"
+    Private Sub hlpFilters_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles hlpFilters.LinkClicked
+        Dim wndHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Apply%20Filters.htm")
+        wndHelp.ShowDialog(Me)
+    End Sub
+#End Region
+
+#Region "LstFilters"
+    Private Sub lstFilters_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstFilters.SelectedValueChanged
+        SaveSettings.SaveFilterSettings(lvwImages.SelectedIndices)
+    End Sub
+
+    Private Sub lstFilters_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstFilters.DoubleClick
+    End Sub
+#End Region
+
+#Region "Use Default Settings"
+    Private Sub chkObtainFilterSettingsFromDefaults_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkObtainFilterSettingsFromDefaults.CheckedChanged
+        SaveSettings.SaveFilterSettings(lvwImages.SelectedIndices)
+        UpdateGUI.UpdateFilterGUI("chkObtainFilterSettingsFromDefaults_CheckedChanged")
+    End Sub
+#End Region
+
+#Region "cmdFilterInfo"
+    Private Sub cmdFilterInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFilterInfo.Click
+        Dim currentFilter As IFilter
+        If lstFilters.SelectedIndex = -1 Then MsgBox("There is no filter selected.", MsgBoxStyle.Exclamation) : Exit Sub
+        ' Filter info and settings are read from the first selected image's profile. The list box
+        ' index is used directly as the index into its filter list.
+        Dim imgProfile As Profile = ImageProfilesList.Item(lvwImages.SelectedIndices(0))
+        currentFilter = imgProfile.Filter_FilterList(lstFilters.SelectedIndex)
+
+        currentFilter.DisplayInfo()
+    End Sub
+#End Region
+
+#Region "cmdFilterSettings"
+    Private Sub cmdFilterSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFilterSettings.Click
+        Dim currentFilter As IFilter
+        If lstFilters.SelectedIndex = -1 Then MsgBox("There is no filter selected.", MsgBoxStyle.Exclamation) : Exit Sub
+
+        Dim imgProfile As Profile = ImageProfilesList.Item(lvwImages.SelectedIndices(0))
+        currentFilter = imgProfile.Filter_FilterList(lstFilters.SelectedIndex)
+
+        currentFilter.DisplaySettings()
+        ' Settings edited on the first selected image's filter are copied to the same filter
+        ' position in every selected image.
+        SaveSettings.SetFilterSettings(lvwImages.SelectedIndices, lstFilters.SelectedIndex, currentFilter.GetSettings)
+    End Sub
+#End Region
+
+#End Region
+
+#Region "Help Manual"
+    Private Sub cmdHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHelp.Click, mnuHelp_HelpManual.Click
+        Dim chmFilePath As String = Application.StartupPath & "\Image Converter & Resizer.chm"
+
+        ' The help manual opens maximized in its own process. When the file is missing, the user
+        ' is told to reinstall.
+        If (New IO.FileInfo(chmFilePath)).Exists Then
+            Dim diaHelp As New ProcessStartInfo(chmFilePath)
+            diaHelp.WindowStyle = ProcessWindowStyle.Maximized
+            Process.Start(diaHelp)
+        Else
+            MsgBox("Unable to find Help Manual!" & ControlChars.NewLine & "Please, re-install Image Converter & Resizer.", MsgBoxStyle.Critical)
+        End If
+    End Sub
+#End Region
+
+#Region "cmdProcess - Process Images!"
+    Private Sub cmdProcess_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdProcess.Click, mnuFile_ProcessImages.Click
+
+        Dim LstValue As Integer
+        Dim ContinueProcess As Boolean = False
+        Dim TrialLicense As Boolean = False
+
+        'Check if a file is being added....
+        If StatusBar.Panels(1).Text = " Adding File(s)..." Then
+            MsgBox("Adding File(s). Please, wait...", MsgBoxStyle.Exclamation)
+            Exit Sub
+        ElseIf lvwImages.Items.Count = 0 Then
+            'Check if there are images in the list
+            MsgBox("Please, add some images to your list first!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        ' An install counts as registered only when the encrypted LicenseName equals the stored
+        ' LicenseCode. Any mismatch, including both values being empty, goes down the trial path.
+        If Registration.EncryptText(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False)) <> RegistryFunctions.LoadSetting("LicenseCode", "", "Software\Image Converter & Resizer\Settings", False) Then
+            Try
+                'Save the Creation Time for the License Expiration... and if File was replaced with a New One then Recreate the LicFile
+                TrialLicense = True
+                Dim erfile As New IO.FileInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer\icr.conf")
+                'Increment in Creation Time Used as Split Timer for Registered and UnRegistered...
+                'Last Modified Date is used to increment the usage... in which the Current Usage is stored in Secdat Stringtype
+                'Read the LastWrite Date and Retrieve the Year
+                If Not erfile.Exists Then
+                    ' With no counter file, the run is allowed only if pSize has never been
+                    ' written. If pSize exists but the file does not, the trial is treated as
+                    ' expired.
+                    If RegistryFunctions.LoadSetting("pSize", -1, "Software\Image Converter & Resizer\Settings", False) = -1 Then
+                        Dim LocFile As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
+                        If Not LocFile.Exists Then LocFile.Create()
+                        Dim FileOP As IO.StreamWriter
+                        FileOP = IO.File.CreateText(erfile.FullName)
+                        FileOP.WriteLine("ÿÿÿßÿÿÿ" & Chr(1) & "f   " & Chr(27) & "   " & Chr(6) & Chr(14) & Chr(1) & "  HGÿÿÿßÿÿÿPSubItem" & Chr(1) & "µ   " & Chr(27) & "  U" & Chr(1) & " 0" & Chr(1) & "c   " & Chr(27) & "ÿÿÿßÿÿ " & Chr(6) & Chr(11) & Chr(1) & " \" & Chr(6) & " KBµ   " & Chr(9) & "¶   " & Chr(1) & "Iÿÿÿßÿÿÿ        " & Chr(24) & " " & Chr(1) & "   " & Chr(1) & "Gÿÿÿßÿÿÿ ")
+                        'The first one is Saved so that Others follow it... Just a Waste Data....
+                        FileOP.Close()
+
+                        'Now is changed to the Init Value By passing the Difference in Year and Months... will be Utilised for the ExpiresMonth Function
+                        erfile.LastWriteTimeUtc = New DateTime(2004, 5, 10, 20, 9, 1)
+                        ' The first trial run starts the count at 1. pSize always holds the use
+                        ' count plus 596, so 597 here means 1 use, matching the file time's
+                        ' seconds value of 1 set above.
+                        RegistryFunctions.SaveSetting("pSize", 597, 0, "", "Software\Image Converter & Resizer\Settings", False, False)
+                        LstValue = 1
+                    Else
+                        ContinueProcess = True
+                    End If
+                Else
+                    ' The use count is the seconds part of the file's UTC last-write time. It only
+                    ' counts when it equals pSize - 596. For example, a file at second 5 and pSize
+                    ' 601 match, so this run becomes use 6 and pSize is set to 602. Any mismatch
+                    ' means expired.
+                    Dim LastwriteTime As DateTime = erfile.LastWriteTimeUtc
+                    LstValue = LastwriteTime.Second
+                    Select Case LstValue
+                        Case CInt(RegistryFunctions.LoadSetting("pSize", 0, "Software\Image Converter & Resizer\Settings", False)) - 596
+                            ' Second 24 is the last accepted value. That run raises the count to
+                            ' 25, and the next run, at second 25, is refused.
+                            If LstValue > 24 Then
+                                ContinueProcess = True
+                            Else
+                                LstValue = LstValue + 1
+                                ' The file time and pSize must move forward together. Updating
+                                ' only one makes the next run's comparison fail, and the trial
+                                ' then reads as expired.
+                                erfile.LastWriteTimeUtc = LastwriteTime.AddSeconds(1)
+                                RegistryFunctions.SaveSetting("pSize", LstValue + 596, 0, "", "Software\Image Converter & Resizer\Settings", False, False)
+                            End If
+                        Case Else
+                            ContinueProcess = True
+                    End Select
+                End If
+            Catch
+                ' Any exception while reading or writing the trial state counts as expired, not as
+                ' a free run.
+                ContinueProcess = True
+            End Try
+        Else
+            TrialLicense = False
+            ' A matching license whose trimmed name has no space is rewritten to "Invalid" and
+            ' refused this time. Because the name changed, the next run no longer matches the code
+            ' and goes through the trial path.
+            If InStr(Trim(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False)), " ") = 0 Then         'Invalid User...
+                RegistryFunctions.SaveSetting("LicenseName", "Invalid", 0, "", "Software\Image Converter & Resizer\Settings", False, False)      'To Invalidate the License the LicenseName is Modified...
+                TrialLicense = True
+                ContinueProcess = True
+            End If
+        End If
+
+        ' Only the trial path can stop processing here. A registered license always reaches the
+        ' progress window.
+        If TrialLicense = True And ContinueProcess = True Then
+            ' The expiry page is loaded from the Content folder next to the executable.
+            Dim wndExpired As New frmHelp(Application.StartupPath + "\Content\TrialExpired.htm")
+            wndExpired.ShowDialog(Me)
+            Exit Sub
+        End If
+
+        Dim wndProgWindow As New frmProgressWindow(Me)
+        If TrialLicense = True Then
+            ' This shows 25 minus the count just recorded. On the first run that is 24 left. After
+            ' the run that raised the count to 25 it shows 0, in red. Counts from 20 up are shown
+            ' in orange.
+            wndProgWindow.lblUsesLeft.Text = "You have " & (25 - LstValue) & " uses left in your Trial Period."
+            wndProgWindow.Height = 248
+            wndProgWindow.lblUsesLeft.Visible = True
+            wndProgWindow.lnkMoreInfo.Visible = True
+            If LstValue > 19 Then wndProgWindow.lblUsesLeft.ForeColor = Color.Orange
+            If LstValue = 25 Then wndProgWindow.lblUsesLeft.ForeColor = Color.Red
+        End If
+
+        wndProgWindow.ShowDialog(Me)
+
+    End Sub
+#End Region
+
+#Region "cmdExit"
+    Public Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFile_Exit.Click, cmdExit.Click
+        ' Application.Exit still raises form closing, so the temporary files are cleaned up on
+        ' this path too.
+        Application.Exit()
+    End Sub
+#End Region
+
+End Class
