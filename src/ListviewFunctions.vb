@@ -5,6 +5,62 @@ Imports System.IO
 
 Public Class ListviewFunctions
 
+    ''' <summary>
+    ''' The Advanced mode window whose list the short forms below work on. Easy mode passes its own
+    ''' controls to the full forms and leaves this Nothing. Only stored here: the window's controls
+    ''' do not exist yet while its field initializers run.
+    ''' </summary>
+    Private Window As frmAdvancedMode
+
+    Public Sub New(Optional ByVal objMainWindow As frmAdvancedMode = Nothing)
+        Window = objMainWindow
+    End Sub
+
+    Public Sub SaveList(ByVal SaveAs As Boolean)
+        ' An untitled list has no file yet, so it is saved as a new one; "" makes SaveList ask.
+        Dim NewList As String = Window.CurrentList
+        If SaveAs Or NewList = "<Untitled List>" Then NewList = ""
+        SetCurrentList(SaveList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel, NewList))
+    End Sub
+
+    Public Sub OpenList()
+        SetCurrentList(OpenList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel))
+    End Sub
+
+    ''' <summary>
+    ''' A cancelled dialog or a failed open returns no file name and leaves the title as it was.
+    ''' </summary>
+    Private Sub SetCurrentList(ByVal NewList As String)
+        If NewList = "" Then Exit Sub
+        Window.CurrentList = NewList
+        Window.Text = "Image Converter & Resizer - " & NewList
+    End Sub
+
+    Public Sub AddFiles(ByVal Filenames() As String)
+        AddFiles(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel, Filenames)
+    End Sub
+
+    Public Sub AddDirectory()
+        AddDirectory(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel)
+    End Sub
+
+    Public Sub FromClipboard()
+        FromClipboard(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel)
+    End Sub
+
+    Public Sub RemoveItems()
+        RemoveItems(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel)
+    End Sub
+
+    Public Sub ClearList(ByVal AskConfirmation As Boolean)
+        ClearList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel, AskConfirmation)
+    End Sub
+
+    Public Sub ShowFileProperties()
+        If Window.lvwImages.SelectedItems.Count = 0 Then Exit Sub
+        ShowFileProperties(Window.lvwImages.SelectedItems(0).SubItems(6).Text)
+    End Sub
+
     Public Function SaveList(ByRef LView As ListView, ByRef IMGList As ImageList, ByRef IMGProfileList As ArrayList, _
     ByVal Statusbar As StatusBar, ByVal CustomStatusBarPanel As CustomStatusBarPanel, ByVal CurrentList As String) As String
 

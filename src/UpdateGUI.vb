@@ -39,6 +39,12 @@ Public Class UpdateGUI
         End With
     End Sub
     ''' <summary>
+    ''' Refreshes the whole settings area for the current selection.
+    ''' </summary>
+    Public Sub UpdateAll()
+        UpdateProfileGUI()
+    End Sub
+    ''' <summary>
     ''' All four panels are hidden first, so at most one is visible afterwards. An unrecognised
     ''' ViewMode leaves them all hidden.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 Imports System.Drawing.Imaging
 Imports System.ComponentModel
 
-Partial Public Class frmMainWindow
+Partial Public Class frmAdvancedMode
     Inherits System.Windows.Forms.Form
 
 #Region " On Window Load & Closing"
@@ -100,6 +100,11 @@ Partial Public Class frmMainWindow
     Private Sub mnuHelp_TipsAndTricks_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_TipsAndTricks.Click
         Dim wndTipsAndTricks As New frmTipsAndTricks
         wndTipsAndTricks.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuHelp_HowToUseCommandLine_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_HowToUseCommandLine.Click
+        Dim wndHelp As New frmHelp(Application.StartupPath & "\Content\CommandLine.htm")
+        wndHelp.ShowDialog(Me)
     End Sub
 
     Private Sub mnuHelp_Register_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_Register.Click
@@ -583,131 +588,5 @@ Partial Public Class frmMainWindow
     End Sub
 #End Region
 
-#Region "cmdProcess - Process Images!"
-    Private Sub cmdProcess_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdProcess.Click, mnuFile_ProcessImages.Click
-
-        Dim LstValue As Integer
-        Dim ContinueProcess As Boolean = False
-        Dim TrialLicense As Boolean = False
-
-        'Check if a file is being added....
-        If StatusBar.Panels(1).Text = " Adding File(s)..." Then
-            MsgBox("Adding File(s). Please, wait...", MsgBoxStyle.Exclamation)
-            Exit Sub
-        ElseIf lvwImages.Items.Count = 0 Then
-            'Check if there are images in the list
-            MsgBox("Please, add some images to your list first!", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-
-        ' An install counts as registered only when the encrypted LicenseName equals the stored
-        ' LicenseCode. Any mismatch, including both values being empty, goes down the trial path.
-        If Registration.EncryptText(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False)) <> RegistryFunctions.LoadSetting("LicenseCode", "", "Software\Image Converter & Resizer\Settings", False) Then
-            Try
-                'Save the Creation Time for the License Expiration... and if File was replaced with a New One then Recreate the LicFile
-                TrialLicense = True
-                Dim erfile As New IO.FileInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer\icr.conf")
-                'Increment in Creation Time Used as Split Timer for Registered and UnRegistered...
-                'Last Modified Date is used to increment the usage... in which the Current Usage is stored in Secdat Stringtype
-                'Read the LastWrite Date and Retrieve the Year
-                If Not erfile.Exists Then
-                    ' With no counter file, the run is allowed only if pSize has never been
-                    ' written. If pSize exists but the file does not, the trial is treated as
-                    ' expired.
-                    If RegistryFunctions.LoadSetting("pSize", -1, "Software\Image Converter & Resizer\Settings", False) = -1 Then
-                        Dim LocFile As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
-                        If Not LocFile.Exists Then LocFile.Create()
-                        Dim FileOP As IO.StreamWriter
-                        FileOP = IO.File.CreateText(erfile.FullName)
-                        FileOP.WriteLine("ÿÿÿßÿÿÿ" & Chr(1) & "f   " & Chr(27) & "   " & Chr(6) & Chr(14) & Chr(1) & "  HGÿÿÿßÿÿÿPSubItem" & Chr(1) & "µ   " & Chr(27) & "  U" & Chr(1) & " 0" & Chr(1) & "c   " & Chr(27) & "ÿÿÿßÿÿ " & Chr(6) & Chr(11) & Chr(1) & " \" & Chr(6) & " KBµ   " & Chr(9) & "¶   " & Chr(1) & "Iÿÿÿßÿÿÿ        " & Chr(24) & " " & Chr(1) & "   " & Chr(1) & "Gÿÿÿßÿÿÿ ")
-                        'The first one is Saved so that Others follow it... Just a Waste Data....
-                        FileOP.Close()
-
-                        'Now is changed to the Init Value By passing the Difference in Year and Months... will be Utilised for the ExpiresMonth Function
-                        erfile.LastWriteTimeUtc = New DateTime(2004, 5, 10, 20, 9, 1)
-                        ' The first trial run starts the count at 1. pSize always holds the use
-                        ' count plus 596, so 597 here means 1 use, matching the file time's
-                        ' seconds value of 1 set above.
-                        RegistryFunctions.SaveSetting("pSize", 597, 0, "", "Software\Image Converter & Resizer\Settings", False, False)
-                        LstValue = 1
-                    Else
-                        ContinueProcess = True
-                    End If
-                Else
-                    ' The use count is the seconds part of the file's UTC last-write time. It only
-                    ' counts when it equals pSize - 596. For example, a file at second 5 and pSize
-                    ' 601 match, so this run becomes use 6 and pSize is set to 602. Any mismatch
-                    ' means expired.
-                    Dim LastwriteTime As DateTime = erfile.LastWriteTimeUtc
-                    LstValue = LastwriteTime.Second
-                    Select Case LstValue
-                        Case CInt(RegistryFunctions.LoadSetting("pSize", 0, "Software\Image Converter & Resizer\Settings", False)) - 596
-                            ' Second 24 is the last accepted value. That run raises the count to
-                            ' 25, and the next run, at second 25, is refused.
-                            If LstValue > 24 Then
-                                ContinueProcess = True
-                            Else
-                                LstValue = LstValue + 1
-                                ' The file time and pSize must move forward together. Updating
-                                ' only one makes the next run's comparison fail, and the trial
-                                ' then reads as expired.
-                                erfile.LastWriteTimeUtc = LastwriteTime.AddSeconds(1)
-                                RegistryFunctions.SaveSetting("pSize", LstValue + 596, 0, "", "Software\Image Converter & Resizer\Settings", False, False)
-                            End If
-                        Case Else
-                            ContinueProcess = True
-                    End Select
-                End If
-            Catch
-                ' Any exception while reading or writing the trial state counts as expired, not as
-                ' a free run.
-                ContinueProcess = True
-            End Try
-        Else
-            TrialLicense = False
-            ' A matching license whose trimmed name has no space is rewritten to "Invalid" and
-            ' refused this time. Because the name changed, the next run no longer matches the code
-            ' and goes through the trial path.
-            If InStr(Trim(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False)), " ") = 0 Then         'Invalid User...
-                RegistryFunctions.SaveSetting("LicenseName", "Invalid", 0, "", "Software\Image Converter & Resizer\Settings", False, False)      'To Invalidate the License the LicenseName is Modified...
-                TrialLicense = True
-                ContinueProcess = True
-            End If
-        End If
-
-        ' Only the trial path can stop processing here. A registered license always reaches the
-        ' progress window.
-        If TrialLicense = True And ContinueProcess = True Then
-            ' The expiry page is loaded from the Content folder next to the executable.
-            Dim wndExpired As New frmHelp(Application.StartupPath + "\Content\TrialExpired.htm")
-            wndExpired.ShowDialog(Me)
-            Exit Sub
-        End If
-
-        Dim wndProgWindow As New frmProgressWindow(Me)
-        If TrialLicense = True Then
-            ' This shows 25 minus the count just recorded. On the first run that is 24 left. After
-            ' the run that raised the count to 25 it shows 0, in red. Counts from 20 up are shown
-            ' in orange.
-            wndProgWindow.lblUsesLeft.Text = "You have " & (25 - LstValue) & " uses left in your Trial Period."
-            wndProgWindow.Height = 248
-            wndProgWindow.lblUsesLeft.Visible = True
-            wndProgWindow.lnkMoreInfo.Visible = True
-            If LstValue > 19 Then wndProgWindow.lblUsesLeft.ForeColor = Color.Orange
-            If LstValue = 25 Then wndProgWindow.lblUsesLeft.ForeColor = Color.Red
-        End If
-
-        wndProgWindow.ShowDialog(Me)
-
-    End Sub
-#End Region
-
-#Region "cmdExit"
-    Public Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFile_Exit.Click, cmdExit.Click
-        ' Application.Exit still raises form closing, so the temporary files are cleaned up on
-        ' this path too.
-        Application.Exit()
-    End Sub
-#End Region
 
 End Class

@@ -1,4 +1,4 @@
-Partial Public Class frmMainWindow
+Partial Public Class frmAdvancedMode
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -10,7 +10,7 @@ Partial Public Class frmMainWindow
     Public Shared Sub Main()
         ' This makes the new form the main form and runs the message loop on this thread. Main
         ' returns only after that form closes, which ends the application.
-        Application.Run(New frmMainWindow)
+        Application.Run(New frmAdvancedMode)
     End Sub
 
     Public Sub New()
@@ -50,37 +50,10 @@ Partial Public Class frmMainWindow
     Friend WithEvents MainMenu As System.Windows.Forms.MainMenu
     Friend WithEvents lblImageFiles As System.Windows.Forms.Label
     Friend WithEvents mnuFile As System.Windows.Forms.MenuItem
-    Friend WithEvents lvwImages As System.Windows.Forms.ListView
-    Friend WithEvents mnuChooseLocationContextMenu_ChooseDirectory As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuChooseLocationContextMenu_OriginalImageLocation As System.Windows.Forms.MenuItem
-    Friend WithEvents ChooseLocationContextMenu As System.Windows.Forms.ContextMenu
-    Friend WithEvents cmdChooseLocation As System.Windows.Forms.Button
-    Friend WithEvents lnkSelectPredefinedSize As System.Windows.Forms.LinkLabel
-    Friend WithEvents lblContrainProportionsNotice As System.Windows.Forms.Label
-    Friend WithEvents pnlModusIndicator As System.Windows.Forms.Panel
-    Friend WithEvents mnuHelp_TipsAndTricks As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuHelp_HelpManual As System.Windows.Forms.MenuItem
     Friend WithEvents clmFilename As System.Windows.Forms.ColumnHeader
-    Friend WithEvents mnuHelp_CheckForUpdate As System.Windows.Forms.MenuItem
     Friend WithEvents clmSize As System.Windows.Forms.ColumnHeader
     Friend WithEvents clmType As System.Windows.Forms.ColumnHeader
     Friend WithEvents clmDateModified As System.Windows.Forms.ColumnHeader
-    Friend WithEvents clmDimensions As System.Windows.Forms.ColumnHeader
-    Friend WithEvents mnuHelp_Separator3 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuHelp_Separator2 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuHelp_Separator1 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuHelp_Register As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Separator1 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Separator2 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting_Custom As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting_Default As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_RemoveItems As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Preview As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_FileProperties As System.Windows.Forms.MenuItem
-    Friend WithEvents ListContextMenu As System.Windows.Forms.ContextMenu
-    Friend WithEvents mnuEdit_mnuFile_Separator2 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuEdit_InvertSelection As System.Windows.Forms.MenuItem
 
     Public CurrentList As String = "<Untitled List>", ImageProfilesList As New ArrayList, AllowChanges As Boolean = True, PreviousViewMode As String = "Convert"
 

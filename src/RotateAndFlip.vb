@@ -1,0 +1,126 @@
+<Serializable()> Public Class RotateAndFlip
+    Implements IFilter
+
+    Private objCheckState As CheckState
+    Public RotateFlip As RotateFlipType = RotateFlipType.RotateNoneFlipNone
+
+    Public Property CheckedState() As CheckState Implements IFilter.CheckedState
+        Get
+            Return objCheckState
+        End Get
+        Set(ByVal Value As CheckState)
+            objCheckState = Value
+        End Set
+    End Property
+
+    Private Class SettingsDialog
+        Inherits System.Windows.Forms.Form
+
+        Private objParent As RotateAndFlip
+
+        Friend WithEvents Label1 As System.Windows.Forms.Label
+        Friend WithEvents lstRotateFlip As System.Windows.Forms.ListBox
+        Friend WithEvents cmdDefault As System.Windows.Forms.Button
+        Friend WithEvents cmdCancel As System.Windows.Forms.Button
+        Friend WithEvents cmdApply As System.Windows.Forms.Button
+
+        Public Sub New(ByVal ParentRef As RotateAndFlip)
+            MyBase.New()
+            Me.objParent = ParentRef
+            Me.Label1 = New System.Windows.Forms.Label
+            Me.lstRotateFlip = New System.Windows.Forms.ListBox
+            Me.cmdDefault = New System.Windows.Forms.Button
+            Me.cmdCancel = New System.Windows.Forms.Button
+            Me.cmdApply = New System.Windows.Forms.Button
+            Me.Label1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Me.Label1.Location = New System.Drawing.Point(8, 8)
+            Me.Label1.Size = New System.Drawing.Size(224, 16)
+            Me.Label1.Text = "Rotate and Flip:"
+            ' The item index is the RotateFlipType value, so the list order must follow the enum.
+            Me.lstRotateFlip.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Me.lstRotateFlip.Items.AddRange(New Object() {"No rotation, no flip", "Rotate 90°", "Rotate 180°", "Rotate 270°", "Flip horizontally", "Rotate 90°, flip horizontally", "Flip vertically", "Rotate 270°, flip horizontally"})
+            Me.lstRotateFlip.Location = New System.Drawing.Point(8, 32)
+            Me.lstRotateFlip.Size = New System.Drawing.Size(312, 120)
+            Me.cmdDefault.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Me.cmdDefault.Location = New System.Drawing.Point(8, 160)
+            Me.cmdDefault.Size = New System.Drawing.Size(64, 24)
+            Me.cmdDefault.Text = "Default"
+            Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Me.cmdCancel.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Me.cmdCancel.Location = New System.Drawing.Point(184, 160)
+            Me.cmdCancel.Size = New System.Drawing.Size(64, 24)
+            Me.cmdCancel.Text = "Cancel"
+            Me.cmdApply.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Me.cmdApply.Location = New System.Drawing.Point(256, 160)
+            Me.cmdApply.Size = New System.Drawing.Size(64, 24)
+            Me.cmdApply.Text = "Apply"
+            Me.CancelButton = Me.cmdCancel
+            Me.ClientSize = New System.Drawing.Size(328, 192)
+            Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.lstRotateFlip, Me.cmdDefault, Me.cmdCancel, Me.cmdApply})
+            Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+            Me.MaximizeBox = False
+            Me.MinimizeBox = False
+            Me.ShowInTaskbar = False
+            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+            Me.Text = "Rotate and Flip - Settings"
+            Me.Icon = New System.Drawing.Icon(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("Image_Converter_and_Resizer.Program Icon.ico"))
+        End Sub
+
+        Private Sub SettingsDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+            lstRotateFlip.SelectedIndex = CInt(objParent.RotateFlip)
+        End Sub
+
+        Private Sub cmdDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefault.Click
+            ' This moves only the selection; the value is kept only if Apply follows.
+            lstRotateFlip.SelectedIndex = 0
+        End Sub
+
+        Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+            Me.Close()
+        End Sub
+
+        Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
+            objParent.RotateFlip = CType(lstRotateFlip.SelectedIndex, RotateFlipType)
+            Me.Close()
+        End Sub
+    End Class
+
+    Public Function GetName() As String Implements IFilter.GetName
+        Return "Rotate and Flip"
+    End Function
+
+    Public Function DisplayInfo() As String Implements IFilter.DisplayInfo
+        MsgBox("With this filter you can rotate your image by 90, 180 or 270 degrees and flip it.", MsgBoxStyle.Information, "Info")
+    End Function
+
+    Public Function DisplaySettings() As Object Implements IFilter.DisplaySettings
+        Dim dlgRotateFlip As New SettingsDialog(Me)
+        dlgRotateFlip.ShowDialog()
+    End Function
+
+    ''' <summary>
+    ''' A quarter turn swaps width and height, so the old Graphics no longer fits the bitmap: a new
+    ''' one is handed back through objGraphics for the filters and the trial notice drawn later.
+    ''' </summary>
+    Public Function ApplyFilter(Optional ByRef objGraphics As System.Drawing.Graphics = Nothing, Optional ByRef objOutputImage As System.Drawing.Bitmap = Nothing) As Object Implements IFilter.ApplyFilter
+        If RotateFlip = RotateFlipType.RotateNoneFlipNone Then Return objOutputImage
+        Try
+            If Not objGraphics Is Nothing Then objGraphics.Dispose()
+            objOutputImage.RotateFlip(RotateFlip)
+            objGraphics = Graphics.FromImage(objOutputImage)
+        Catch ex As Exception
+            Throw New Exception("Rotate and Flip Filter - Error: " & ex.Message)
+        End Try
+        Return objOutputImage
+    End Function
+
+    Public Function GetSettings() As System.Collections.ArrayList Implements IFilter.GetSettings
+        Dim objSettings As New ArrayList
+        objSettings.Add(CInt(RotateFlip))
+        Return objSettings
+    End Function
+
+    Public Function SetSettings(ByVal SettingsList As System.Collections.ArrayList) As Object Implements IFilter.SetSettings
+        RotateFlip = CType(SettingsList(0), RotateFlipType)
+    End Function
+End Class
