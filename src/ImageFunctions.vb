@@ -251,7 +251,7 @@ Public Class ImageFunctions
             If Not Directory.Exists(OutputFilePath) Then
                 Directory.CreateDirectory(OutputFilePath)
             End If
-            Dim SavePath As String = OutputFilePath & "\" & OutputFileName
+            Dim SavePath As String = OutputFilePath & Path.DirectorySeparatorChar & OutputFileName
             Dim FileExtension As String
             ' Picks the first free name. For example, "photo.jpg" becomes "photo (1).jpg",
             ' then "photo (2).jpg". The extension starts at the first dot, so "a.tar.gz"
@@ -266,7 +266,7 @@ Public Class ImageFunctions
                     FileExtension = ""
                 End If
                 count += 1
-                SavePath = OutputFilePath & "\" & Replace(OutputFileName, FileExtension, "") & " (" & count & ")" & FileExtension
+                SavePath = OutputFilePath & Path.DirectorySeparatorChar & Replace(OutputFileName, FileExtension, "") & " (" & count & ")" & FileExtension
             End While
 
             If ConvertImage = False Then

@@ -99,14 +99,18 @@
     End Function
 
     ''' <summary>
-    ''' A quarter turn swaps width and height, so the old Graphics no longer fits the bitmap: a new
-    ''' one is handed back through objGraphics for the filters and the trial notice drawn later.
+    ''' A quarter turn swaps width and height, so the old Graphics no longer fits the bitmap: the
+    ''' turned bitmap and a Graphics for it are handed back for the filters and the trial notice
+    ''' drawn later. The turn is done on a 32bpp copy, as libgdiplus fails on 24bpp bitmaps.
     ''' </summary>
     Public Function ApplyFilter(Optional ByRef objGraphics As System.Drawing.Graphics = Nothing, Optional ByRef objOutputImage As System.Drawing.Bitmap = Nothing) As Object Implements IFilter.ApplyFilter
         If RotateFlip = RotateFlipType.RotateNoneFlipNone Then Return objOutputImage
         Try
             If Not objGraphics Is Nothing Then objGraphics.Dispose()
-            objOutputImage.RotateFlip(RotateFlip)
+            Dim objRotated As New Bitmap(objOutputImage)
+            objOutputImage.Dispose()
+            objRotated.RotateFlip(RotateFlip)
+            objOutputImage = objRotated
             objGraphics = Graphics.FromImage(objOutputImage)
         Catch ex As Exception
             Throw New Exception("Rotate and Flip Filter - Error: " & ex.Message)
