@@ -247,6 +247,8 @@ Public Class ImageFunctions
         Dim count As Integer = 0
         Dim AllEncoders() As System.Drawing.Imaging.ImageCodecInfo = System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
         Try
+            ' GDI+ takes the path as it is, and on Linux "\" is no separator to it.
+            OutputFilePath = OutputFilePath.Replace("\"c, Path.DirectorySeparatorChar)
             ' CreateDirectory also creates any missing parent folders.
             If Not Directory.Exists(OutputFilePath) Then
                 Directory.CreateDirectory(OutputFilePath)

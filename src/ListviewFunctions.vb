@@ -136,7 +136,6 @@ Public Class ListviewFunctions
                     Thumb = Preview.GetThumbnailImage(64, 64, AddressOf AbortThumbnailGeneration, IntPtr.Zero)
                     IMGList.Images.Add(Thumb)
                     Preview.Dispose()
-                    Thumb.Dispose()
                 Catch
                     IMGList.Images.Add( _
                     New Bitmap(Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.ImageNotFound.bmp")))
@@ -238,7 +237,6 @@ Public Class ListviewFunctions
                 If Not TheBitmap Is Nothing Then
                     TheBitmap.Dispose()
                     TheBitmap = Nothing
-                    Thumb.Dispose()
                 End If
 
                 If Not Thumb Is Nothing Then
@@ -328,7 +326,7 @@ Public Class ListviewFunctions
 
         Dim clip As Image
         Dim ClipboardLocation As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & _
-        "\Image Converter & Resizer\Clipboard (" & Format(Now, "Hmmss") & ").bmp"
+        Path.DirectorySeparatorChar & "Image Converter & Resizer" & Path.DirectorySeparatorChar & "Clipboard (" & Format(Now, "Hmmss") & ").bmp"
 
         If Clipboard.GetDataObject.GetDataPresent(DataFormats.Bitmap) Then
             clip = DirectCast(Clipboard.GetDataObject.GetData(DataFormats.Bitmap, True), System.Drawing.Image)

@@ -61,7 +61,7 @@ Public Class frmPreview
 
 			OriginalImage = Bitmap.FromFile(MainWindowRef.lvwImages.Items(ListIndex).SubItems(6).Text)
 			imgOriginal.Image = OriginalImage
-			PreviewImage = CType(Bitmap.FromFile(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer\Preview.img"), System.Drawing.Bitmap)
+			PreviewImage = CType(Bitmap.FromFile(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Image Converter & Resizer", "Preview.img")), System.Drawing.Bitmap)
 			imgPreview.Image = PreviewImage
 
 			pnlProgress.Visible = False
@@ -72,7 +72,7 @@ Public Class frmPreview
 		End Try
 	End Sub
 
-	Private Sub frmPreview_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+	Private Sub frmPreview_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize, MyBase.Shown
 		pnlOriginal.Width = CInt(Me.Width / 100 * pnlOriginalPercentageUsed)
 	End Sub
 

@@ -1,0 +1,55 @@
+''' <summary>
+''' Closes every modal window (dialog or message box) that the code under test opens, from a timer
+''' on the test's own thread, so that no test waits on one. Each is kept in Seen, closed, for the
+''' test to read. With FileName set, a file dialog is answered with that file instead.
+''' </summary>
+Public Class DialogCloser
+    Implements IDisposable
+
+    Public Seen As New List(Of Form)
+    Public FileName As String
+    Private WithEvents Ticker As New Timer
+
+    Public Sub New()
+        Ticker.Interval = 50
+        Ticker.Start()
+    End Sub
+
+    Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
+        For Each Window As Form In New ArrayList(Application.OpenForms)
+            If Window.Modal AndAlso Not Seen.Contains(Window) Then
+                Seen.Add(Window)
+                ' Closed after the tick, so that a message box opened while closing gets its turn.
+                If FileName IsNot Nothing AndAlso Window.GetType.Name = "DialogForm" Then
+                    Window.BeginInvoke(New MethodInvoker(Sub() AnswerFileDialog(Window)))
+                Else
+                    Window.BeginInvoke(New MethodInvoker(AddressOf Window.Close))
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Sub AnswerFileDialog(ByVal Window As Form)
+        For Each Part As Control In Window.Controls
+            If Part.GetType Is GetType(ComboBox) AndAlso Part.Text = "" Then Part.Text = FileName
+        Next
+        For Each Part As Control In Window.Controls
+            If TypeOf Part Is Button AndAlso (Part.Text = "Open" Or Part.Text = "Save") Then CType(Part, Button).PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The texts of the message boxes seen, in order.
+    ''' </summary>
+    Public Function Messages() As List(Of String)
+        Dim Texts As New List(Of String)
+        For Each Window As Form In Seen
+            If Window.GetType.Name = "MessageBoxForm" Then Texts.Add(Window.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Window).ToString)
+        Next
+        Return Texts
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ticker.Dispose()
+    End Sub
+End Class
