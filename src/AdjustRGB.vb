@@ -92,10 +92,10 @@ Imports System.Drawing.Imaging
 
 
                     'move to the next pixel                                        
-                    scan0 = CType(scan0.ToInt32() + 3, IntPtr)
+                    scan0 = CType(scan0.ToInt64() + 3, IntPtr)
                 Next
                 'move to the next line in the image
-                scan0 = CType(scan0.ToInt32 + stride, IntPtr)
+                scan0 = CType(scan0.ToInt64 + stride, IntPtr)
             Next
 
             objOutputImage.UnlockBits(pixelData)

@@ -250,11 +250,11 @@
                     System.Runtime.InteropServices.Marshal.WriteByte(ptrScan0, 0, CByte(intAdjust))
 
                     ' Move to next pixel
-                    ptrScan0 = ptrScan0.ToInt32 + 1
+                    ptrScan0 = ptrScan0.ToInt64 + 1
 
                 Next intColumn
                 ' Jump over the row padding so the next row starts at its own first pixel.
-                ptrScan0 = ptrScan0.ToInt32 + SkipSize
+                ptrScan0 = ptrScan0.ToInt64 + SkipSize
             Next intRow
             ' Unlock the bitmap
             objOutputImage.UnlockBits(objBitmapData)

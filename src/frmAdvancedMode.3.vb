@@ -33,6 +33,34 @@ Partial Public Class frmAdvancedMode
             Exit Sub
         End If
 
+        CheckTrial(lInt_WinCount, lBln_Check, lBln_TrialCrap)
+
+        ' The expiry page shows only when the trial path ran and it failed.
+        If lBln_Check And lBln_TrialCrap Then
+            Dim help As New frmHelp(Application.StartupPath & "\Content\TrialExpired.htm")
+            help.ShowDialog(Me)
+        Else
+            Dim frmProgressWindow_Load As New frmProgressWindow(Me) 'Load up "Process Window"
+            If lBln_Check Then
+                ' For example, a count of 5 shows 20 uses left. It turns orange above 19 and red
+                ' at 25, which shows 0.
+                frmProgressWindow_Load.lblUsesLeft.Text = "You have " + CStr(25 - lInt_WinCount) + " uses left in your Trial Period."
+                frmProgressWindow_Load.Height = 248
+                frmProgressWindow_Load.lblUsesLeft.Visible = True
+                frmProgressWindow_Load.lnkMoreInfo.Visible = True
+                If lInt_WinCount > 19 Then : frmProgressWindow_Load.lblUsesLeft.ForeColor = Color.Orange : End If
+                If lInt_WinCount = 25 Then : frmProgressWindow_Load.lblUsesLeft.ForeColor = Color.Red : End If
+            End If
+            frmProgressWindow_Load.ShowDialog(Me)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The licence and trial check that processing runs behind, in Advanced and in Easy mode.
+    ''' lBln_Check tells whether the trial path ran, lBln_TrialCrap whether it refused this run,
+    ''' and lInt_WinCount is the run it counted.
+    ''' </summary>
+    Public Shared Sub CheckTrial(ByRef lInt_WinCount As Integer, ByRef lBln_Check As Boolean, ByRef lBln_TrialCrap As Boolean)
         'if Registered, skip over the trial code and go to "frmProgressWindow"
         If Registration.EncryptText(CStr(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False))) = RegistryFunctions.LoadSetting("LicenseCode", "", "Software\Image Converter & Resizer\Settings", False) _
         Then
@@ -94,25 +122,6 @@ Partial Public Class frmAdvancedMode
                 ' trial.
                 lBln_TrialCrap = True
             End Try
-        End If
-
-        ' The expiry page shows only when the trial path ran and it failed.
-        If lBln_Check And lBln_TrialCrap Then
-            Dim help As New frmHelp(Application.StartupPath & "\Content\TrialExpired.htm")
-            help.ShowDialog(Me)
-        Else
-            Dim frmProgressWindow_Load As New frmProgressWindow(Me) 'Load up "Process Window"
-            If lBln_Check Then
-                ' For example, a count of 5 shows 20 uses left. It turns orange above 19 and red
-                ' at 25, which shows 0.
-                frmProgressWindow_Load.lblUsesLeft.Text = "You have " + CStr(25 - lInt_WinCount) + " uses left in your Trial Period."
-                frmProgressWindow_Load.Height = 248
-                frmProgressWindow_Load.lblUsesLeft.Visible = True
-                frmProgressWindow_Load.lnkMoreInfo.Visible = True
-                If lInt_WinCount > 19 Then : frmProgressWindow_Load.lblUsesLeft.ForeColor = Color.Orange : End If
-                If lInt_WinCount = 25 Then : frmProgressWindow_Load.lblUsesLeft.ForeColor = Color.Red : End If
-            End If
-            frmProgressWindow_Load.ShowDialog(Me)
         End If
     End Sub
 #End Region

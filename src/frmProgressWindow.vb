@@ -66,11 +66,11 @@ Public Class frmProgressWindow
 
                         'Parse the filename into its components
                         strFilename = StrReverse(strImagePath)
-                        ' Reverse the path, cut at the first "\" and reverse back to get the part
-                        ' after the last backslash, e.g. "C:\Pics\a.b.jpg" gives "a.b.jpg". A path
-                        ' with no "\" makes IndexOf return -1, Substring throws, and the image is
-                        ' logged as an error.
-                        strFilename = strFilename.Substring(0, strFilename.IndexOf("\"))
+                        ' Reverse the path, cut at the first separator ("\" on Windows, "/" on
+                        ' Linux) and reverse back to get the part after the last one, e.g.
+                        ' "C:\Pics\a.b.jpg" gives "a.b.jpg". A path with no separator makes IndexOf
+                        ' return -1, Substring throws, and the image is logged as an error.
+                        strFilename = strFilename.Substring(0, strFilename.IndexOf(IO.Path.DirectorySeparatorChar))
                         strFilename = StrReverse(strFilename)
                         If strFilename.IndexOf(".") <> -1 Then
                             ' The split is at the first dot, so "a.b.jpg" gives filename "a" and
@@ -122,10 +122,10 @@ Public Class frmProgressWindow
                         'Configure Output location and filename
                         Dim strOutputLocation As String, strOutputFilename As String
                         strOutputLocation = objProfile.Rename_Location
-                        ' %OriginalLocation% is the path with "\name.ext" removed, e.g.
-                        ' "C:\Pics\a.jpg" gives "C:\Pics". Replace removes every match of that
+                        ' %OriginalLocation% is the path with its separator and "name.ext" removed,
+                        ' e.g. "C:\Pics\a.jpg" gives "C:\Pics". Replace removes every match of that
                         ' text, not only the last one.
-                        strOutputLocation = strOutputLocation.Replace("%OriginalLocation%", Replace(strImagePath, "\" & strFilename & strExtension, ""))
+                        strOutputLocation = strOutputLocation.Replace("%OriginalLocation%", Replace(strImagePath, IO.Path.DirectorySeparatorChar & strFilename & strExtension, ""))
                         strOutputFilename = objProfile.Rename_Filename
                         If strOutputFilename = "" Then
                             strOutputFilename = "%OriginalFilename% (Modified)"
