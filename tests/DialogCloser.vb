@@ -8,16 +8,23 @@ Public Class DialogCloser
 
     Public Seen As New List(Of Form)
     Public FileName As String
+    ''' <summary>
+    ''' A window is closed only once this answers True for it (by default at once).
+    ''' </summary>
+    Public CloseWhen As Func(Of Form, Boolean) = Function(Window) True
     Private WithEvents Ticker As New Timer
 
     Public Sub New()
+        ' The pointer is kept off the windows: Mono's LinkLabel fails on a mouse move over a link
+        ' that is not laid out yet.
+        Cursor.Position = Point.Empty
         Ticker.Interval = 50
         Ticker.Start()
     End Sub
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         For Each Window As Form In New ArrayList(Application.OpenForms)
-            If Window.Modal AndAlso Not Seen.Contains(Window) Then
+            If Window.Modal AndAlso Not Seen.Contains(Window) AndAlso CloseWhen(Window) Then
                 Seen.Add(Window)
                 ' Closed after the tick, so that a message box opened while closing gets its turn.
                 If FileName IsNot Nothing AndAlso Window.GetType.Name = "DialogForm" Then

@@ -1,0 +1,200 @@
+''' <summary>
+''' Processing, through frmProgressWindow.ProcessImages as the window runs it, reading back the
+''' files it writes; and the trial check that both modes run before it.
+''' </summary>
+Public Class ProcessingTests
+
+    Private Function NewProfile(ByVal Folder As String, ByVal Filename As String) As CustomProfile
+        Dim Settings As New CustomProfile
+        Settings.Convert_ObtainFromDefaults = False
+        Settings.Resize_ObtainFromDefaults = False
+        Settings.Rename_ObtainFromDefaults = False
+        Settings.Filter_ObtainFromDefaults = False
+        Settings.Rename_Location = Folder
+        Settings.Rename_Filename = Filename
+        Return Settings
+    End Function
+
+    ''' <summary>
+    ''' Runs the progress window's own processing on the images, each with its profile.
+    ''' </summary>
+    Private Function Process(ByVal Images() As String, ByVal Profiles() As Profile) As String()
+        Using Closer As New DialogCloser
+            Dim Window As New frmAdvancedMode
+            Window.Show()
+            Window.ListviewFunctions.AddFiles(Images)
+            For i As Integer = 0 To Profiles.Length - 1
+                Window.ImageProfilesList(i) = Profiles(i)
+            Next
+            Dim Progress As New frmProgressWindow(Window)
+            Progress.ProcessImages()
+            Assert.Equal(Images.Length, Progress.prbTotalProgress.Value)
+            Dim Errors() As String = GetType(frmProgressWindow).GetField("ErrorList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Progress)
+            Window.Close()
+            Return Errors
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ImagesAreConvertedResizedFilteredAndSavedWithTheTrialNotice()
+        Dim Folder As String = NewFolder()
+        Dim Source As String = MakeImage(Folder, "photo.png", 300, 200, Color.FromArgb(10, 20, 30), ImageFormat.Png)
+        Dim Settings As CustomProfile = NewProfile(Folder & "\out\small", "%OriginalFilename% small")
+        Settings.Convert_ConvertImage = True
+        Settings.Convert_OutputFormat = 1
+        Settings.Convert_JPGSettings.Quality = 100
+        Settings.Resize_ResizeImage = True
+        Settings.Resize_ImageWidth = 240
+        Settings.Resize_Settings.ConstrainProportions = True
+        CType(Settings.Filter_FilterList(2), IFilter).CheckedState = CheckState.Checked
+        Dim Turn As RotateAndFlip = Settings.Filter_FilterList(5)
+        Turn.CheckedState = CheckState.Checked
+        Turn.RotateFlip = RotateFlipType.Rotate90FlipNone
+
+        Assert.Empty(Process(New String() {Source}, New Profile() {Settings}))
+        Using Saved As New Bitmap(Path.Combine(Folder, "out", "small", "photo small.jpg"))
+            Assert.True(ImageFormat.Jpeg.Equals(Saved.RawFormat))
+            Assert.Equal(New Size(160, 240), Saved.Size)
+            Dim Inverted As Color = Saved.GetPixel(100, 200)
+            Assert.InRange(CInt(Inverted.B), 215, 235)
+            ' The trial notice's black box, drawn on the turned image.
+            Assert.InRange(CInt(Saved.GetPixel(2, 16).R), 0, 40)
+            Assert.InRange(CInt(Saved.GetPixel(2, 30).R), 200, 255)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachFormatIsWrittenWithItsExtension()
+        Dim Folder As String = NewFolder()
+        Dim Sources As New List(Of String)
+        Dim Profiles As New List(Of Profile)
+        For Format As Integer = 0 To 4
+            Sources.Add(MakeImage(Folder, "image" & Format & ".png", 30, 20, Color.Orange, ImageFormat.Png))
+            Dim Settings As CustomProfile = NewProfile(Folder, "%OriginalFilename% (Modified)")
+            Settings.Convert_ConvertImage = True
+            Settings.Convert_OutputFormat = Format
+            Profiles.Add(Settings)
+        Next
+        Assert.Empty(Process(Sources.ToArray, Profiles.ToArray))
+        Dim Expected() As ImageFormat = {ImageFormat.Bmp, ImageFormat.Jpeg, ImageFormat.Gif, ImageFormat.Tiff, ImageFormat.Png}
+        Dim Extensions() As String = {"bmp", "jpg", "gif", "tiff", "png"}
+        For Format As Integer = 0 To 4
+            Using Saved As New Bitmap(Path.Combine(Folder, "image" & Format & " (Modified)." & Extensions(Format)))
+                Assert.True(Expected(Format).Equals(Saved.RawFormat), Extensions(Format))
+                Assert.Equal(New Size(30, 20), Saved.Size)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TakenNamesAreNumberedAndOverwriteReplacesTheOriginal()
+        Dim Folder As String = NewFolder()
+        Dim Source As String = MakeImage(Folder, "pic.gif", 40, 30, Color.Red, ImageFormat.Gif)
+        Dim Same As CustomProfile = NewProfile("%OriginalLocation%", "")
+        Assert.Empty(Process(New String() {Source, Source}, New Profile() {Same, Same}))
+        Assert.True(File.Exists(Path.Combine(Folder, "pic (Modified).gif")))
+        Using Numbered As New Bitmap(Path.Combine(Folder, "pic (Modified) (1).gif"))
+            Assert.True(ImageFormat.Gif.Equals(Numbered.RawFormat))
+        End Using
+
+        Dim Overwrite As CustomProfile = NewProfile("%OriginalLocation%", "ignored")
+        Overwrite.Rename_OverwriteExistingImage = True
+        Overwrite.Resize_ResizeImage = True
+        Overwrite.Resize_Units = 1
+        Overwrite.Resize_ImageWidth = 50
+        Overwrite.Resize_ImageHeight = 50
+        Assert.Empty(Process(New String() {Source}, New Profile() {Overwrite}))
+        Using Replaced As New Bitmap(Source)
+            Assert.Equal(New Size(20, 15), Replaced.Size)
+        End Using
+        Assert.Equal(3, Directory.GetFiles(Folder).Length)
+    End Sub
+
+    <Fact>
+    Public Sub ResizingHonoursUnitsAndProportions()
+        Dim Folder As String = NewFolder()
+        Dim Source As String = Path.Combine(Folder, "inch.png")
+        Using Picture As New Bitmap(200, 100)
+            Picture.Save(Source, ImageFormat.Png)
+        End Using
+        ' Units: pixels, percent, centimetres, millimetres, inches at 96 dpi; then proportions from the
+        ' width and from the height.
+        Dim Cases As Object()() = {
+            New Object() {0, 50.0, 40.0, False, False, New Size(50, 40)},
+            New Object() {1, 50.0, 10.0, False, False, New Size(100, 10)},
+            New Object() {2, 2.54, 1.27, False, False, New Size(96, 48)},
+            New Object() {3, 25.4, 50.8, False, False, New Size(96, 192)},
+            New Object() {4, 1.0, 0.5, False, False, New Size(96, 48)},
+            New Object() {0, 80.0, 0.0, True, True, New Size(80, 40)},
+            New Object() {0, 999.0, 30.0, True, False, New Size(60, 30)}}
+        For Each Item As Object() In Cases
+            Dim Processor As New ImageFunctions
+            Processor.OpenImage(Source, True)
+            Processor.ResizeImage(Item(0), Item(1), Item(2), Item(3), True, Item(4))
+            Processor.SaveImage(Folder, "out.png", True, 4)
+            Processor.Cleanup()
+            Using Saved As New Bitmap(Path.Combine(Folder, "out.png"))
+                Assert.Equal(CType(Item(5), Size), Saved.Size)
+            End Using
+            File.Delete(Path.Combine(Folder, "out.png"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AFailingImageIsListedAndTheOthersAreProcessed()
+        Dim Folder As String = NewFolder()
+        Dim Gone As String = MakeImage(Folder, "gone.png", 10, 10, Color.Red, ImageFormat.Png)
+        Dim Kept As String = MakeImage(Folder, "kept.png", 10, 10, Color.Red, ImageFormat.Png)
+        Using Closer As New DialogCloser
+            Dim Window As New frmAdvancedMode
+            Window.Show()
+            Window.ListviewFunctions.AddFiles(New String() {Gone, Kept})
+            File.Delete(Gone)
+            Dim Progress As New frmProgressWindow(Window)
+            Progress.Show()
+            While Progress.cmdCancel.Text <> "&Close"
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.True(Progress.pnlOperationComplete.Visible)
+            Assert.Equal("Unable to open image. (gone.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
+            Assert.True(File.Exists(Path.Combine(Folder, "kept (Modified).png")))
+            Progress.Close()
+            Window.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTrialCountsEachRunAndRefusesTheTwentySixth()
+        Dim Folder As String = NewFolder()
+        Using Closer As New DialogCloser
+            Closer.CloseWhen = Function(Shown) Not TypeOf Shown Is frmProgressWindow OrElse CType(Shown, frmProgressWindow).cmdCancel.Text = "&Close"
+            Dim Window As New frmAdvancedMode
+            Window.Show()
+            Window.cmdProcess.PerformClick()
+            Assert.Equal("Please, add some images to your list first!", Closer.Messages.Last)
+            Window.ListviewFunctions.AddFiles(New String() {MakeImage(Folder, "run.png", 10, 10, Color.Red, ImageFormat.Png)})
+            Window.ImageProfilesList(0) = NewProfile(Folder, "run")
+
+            Window.cmdProcess.PerformClick()
+            Dim FirstRun As frmProgressWindow = Closer.Seen.Last
+            Assert.Equal("You have 24 uses left in your Trial Period.", FirstRun.lblUsesLeft.Text)
+            Assert.True(File.Exists(Path.Combine(Folder, "run (1).png")))
+
+            ' Runs 2 to 25 count up one by one; the run after the last is refused.
+            Dim Count As Integer, Trial As Boolean, Refused As Boolean
+            For Run As Integer = 2 To 25
+                frmAdvancedMode.CheckTrial(Count, Trial, Refused)
+                Assert.Equal(Run, Count)
+                Assert.True(Trial And Not Refused)
+            Next
+            frmAdvancedMode.CheckTrial(Count, Trial, Refused)
+            Assert.True(Refused)
+            Window.cmdProcess.PerformClick()
+            Dim Expired As frmHelp = Closer.Seen.Last
+            Assert.Equal(Application.StartupPath & "\Content\TrialExpired.htm", GetType(frmHelp).GetField("Address", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Expired))
+            Window.Close()
+        End Using
+    End Sub
+
+End Class
