@@ -113,6 +113,11 @@ Partial Public Class frmAdvancedMode
     End Sub
 
     Private Sub mnuHelp_CheckForUpdate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_CheckForUpdate.Click
+        CheckForUpdate()
+    End Sub
+
+    ' Shared, as Easy mode's Help menu offers the same.
+    Public Shared Sub CheckForUpdate()
         If MsgBox("You will be directed to our website, where you can find the latest version information." & vbCrLf & "Please, make sure that you are connected to the internet." & vbCrLf & vbCrLf & "Click the ""Ok"" button to visit our website, or click the ""Cancel"" button to close this dialog.", 32 + 1, "Check for Update") = MsgBoxResult.Ok Then
             'Load website here!
             Process.Start("http://www.velsator.example/?page=icr.update&version=1.2")
@@ -574,6 +579,11 @@ Partial Public Class frmAdvancedMode
 
 #Region "Help Manual"
     Private Sub cmdHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHelp.Click, mnuHelp_HelpManual.Click
+        ShowHelpManual()
+    End Sub
+
+    ' Shared, as Easy mode's Help menu offers the same.
+    Public Shared Sub ShowHelpManual()
         Dim chmFilePath As String = Application.StartupPath & "\Image Converter & Resizer.chm"
 
         ' The help manual opens maximized in its own process. When the file is missing, the user

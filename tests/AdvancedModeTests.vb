@@ -216,6 +216,8 @@ Public Class AdvancedModeTests
         Using Closer As New DialogCloser
             Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.png", 40, 30, Color.FromArgb(10, 20, 30), ImageFormat.Png))
             Dim Custom As New CustomProfile
+            Custom.Convert_ObtainFromDefaults = False
+            Custom.Resize_ObtainFromDefaults = False
             Custom.Filter_ObtainFromDefaults = False
             CType(Custom.Filter_FilterList(2), IFilter).CheckedState = CheckState.Checked
             Window.ImageProfilesList(0) = Custom

@@ -149,6 +149,8 @@ Public Class ProcessingTests
             Dim Window As New frmAdvancedMode
             Window.Show()
             Window.ListviewFunctions.AddFiles(New String() {Gone, Kept})
+            Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
+            Window.ImageProfilesList(1) = Window.ImageProfilesList(0)
             File.Delete(Gone)
             Dim Progress As New frmProgressWindow(Window)
             Progress.Show()
