@@ -118,6 +118,8 @@ Partial Public Class frmAdvancedMode
 
     ' Shared, as Easy mode's Help menu offers the same.
     Public Shared Sub CheckForUpdate()
+        ' A failure to start the browser is ignored, as in frmWelcome.
+        On Error Resume Next
         If MsgBox("You will be directed to our website, where you can find the latest version information." & vbCrLf & "Please, make sure that you are connected to the internet." & vbCrLf & vbCrLf & "Click the ""Ok"" button to visit our website, or click the ""Cancel"" button to close this dialog.", 32 + 1, "Check for Update") = MsgBoxResult.Ok Then
             'Load website here!
             Process.Start("http://www.velsator.example/?page=icr.update&version=1.2")

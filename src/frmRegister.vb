@@ -58,6 +58,8 @@ Public Class frmRegister
     End Sub
 
     Private Sub cmdBuyNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuyNow.Click
+        ' A failure to start the browser is ignored, as in frmWelcome.
+        On Error Resume Next
         System.Diagnostics.Process.Start("https://www.regnow.com/softsell/nph-softsell.cgi?item=YOUR_REGNOW_ITEM_ID&linkid=registernowv12")
     End Sub
 

@@ -88,6 +88,20 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BrightnessAndAdjustRGBShiftTheChannelsOfEveryPixelWithinRange()
+        Dim Picture As Bitmap = Fill(7, 5, Color.FromArgb(200, 100, 50))
+        Dim Brighter As New Brightness
+        Brighter.SetSettings(New ArrayList(New Object() {100}))
+        Brighter.ApplyFilter(Graphics.FromImage(Picture), Picture)
+        Assert.Equal(Color.FromArgb(255, 200, 150).ToArgb, Picture.GetPixel(6, 4).ToArgb)
+        Dim Colours As New AdjustRGB
+        Colours.SetSettings(New ArrayList(New Object() {-255, 10, 0}))
+        Colours.ApplyFilter(Graphics.FromImage(Picture), Picture)
+        Assert.Equal(Color.FromArgb(0, 210, 150).ToArgb, Picture.GetPixel(0, 0).ToArgb)
+        Assert.Equal(Color.FromArgb(0, 210, 150).ToArgb, Picture.GetPixel(6, 4).ToArgb)
+    End Sub
+
     Private Function Fill(ByVal Width As Integer, ByVal Height As Integer, ByVal Colour As Color) As Bitmap
         Dim Picture As New Bitmap(Width, Height, PixelFormat.Format24bppRgb)
         Using Painter As Graphics = Graphics.FromImage(Picture)
