@@ -3,14 +3,6 @@ Partial Class frmAdvancedMode
 
 #Region " Vom Windows Form Designer generierter Code "
 
-    Friend WithEvents mnuListContextMenu_FileProperties As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Preview As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_RemoveItems As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting_Default As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_UseSetting_Custom As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Separator2 As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuListContextMenu_Separator1 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuHelp_Register As System.Windows.Forms.MenuItem
     Friend WithEvents mnuHelp_Separator1 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuHelp_Separator2 As System.Windows.Forms.MenuItem
@@ -22,9 +14,6 @@ Partial Class frmAdvancedMode
     Friend WithEvents lblContrainProportionsNotice As System.Windows.Forms.Label
     Friend WithEvents lnkSelectPredefinedSize As System.Windows.Forms.LinkLabel
     Friend WithEvents cmdChooseLocation As System.Windows.Forms.Button
-    Friend WithEvents ChooseLocationContextMenu As System.Windows.Forms.ContextMenu
-    Friend WithEvents mnuChooseLocationContextMenu_OriginalImageLocation As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuChooseLocationContextMenu_ChooseDirectory As System.Windows.Forms.MenuItem
     Friend WithEvents lblEmptyListWarning As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents mnuHelp_HowToUseCommandLine As System.Windows.Forms.MenuItem

@@ -53,6 +53,5 @@ Partial Class frmAdvancedMode
     Friend WithEvents mnuEdit_SelectAll As System.Windows.Forms.MenuItem
     Friend WithEvents mnuEdit_InvertSelection As System.Windows.Forms.MenuItem
     Friend WithEvents mnuEdit_mnuFile_Separator2 As System.Windows.Forms.MenuItem
-    Friend WithEvents ListContextMenu As System.Windows.Forms.ContextMenu
 
 End Class
