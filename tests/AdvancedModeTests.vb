@@ -167,12 +167,32 @@ Public Class AdvancedModeTests
             Assert.True(Custom.Resize_ResizeImage)
             Assert.Equal(640L, Custom.Resize_ImageWidth)
 
+            Dim Resampling As New frmResizeSettings(Window)
+            Resampling.Show()
+            Resampling.chkConstrainProportions.Checked = True
+            Resampling.cmbResampleMethod.SelectedIndex = 4
+            Resampling.cmdOk.PerformClick()
+            Assert.True(Custom.Resize_Settings.ConstrainProportions)
+            Assert.Equal(4, Custom.Resize_Settings.ResampleMethod)
+            Assert.True(Window.optDefineWidthOnly.Visible)
+
             Dim Sizes As New frmPredefinedSize(Window)
             Sizes.Show()
             Sizes.lstSizes.SelectedItem = "800x600"
             Sizes.cmdOk.PerformClick()
             Assert.Equal(New Long() {800, 600}, New Long() {Custom.Resize_ImageWidth, Custom.Resize_ImageHeight})
             Assert.Equal(0, Custom.Resize_Units)
+
+            ClickOn(Window.cmdConvert)
+            Window.chkObtainConvertSettingsFromDefaults.Checked = False
+            Window.chkConvertImage.Checked = True
+            Window.cmbOutputFormat.SelectedIndex = 1
+            Assert.True(Window.cmdConvertSettings.Enabled)
+            Dim Quality As New frmConvertSettings(Window)
+            Quality.Show()
+            Quality.cmbQualityLevel.SelectedIndex = 0
+            Quality.cmdOk.PerformClick()
+            Assert.Equal(20, Custom.Convert_JPGSettings.Quality)
 
             ClickOn(Window.cmdRename)
             Window.chkObtainRenameSettingsFromDefaults.Checked = False
