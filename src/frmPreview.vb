@@ -72,6 +72,7 @@ Public Class frmPreview
 		End Try
 	End Sub
 
+	' Shown too: Mono scales the form's controls after Load, which leaves the panels overlapping.
 	Private Sub frmPreview_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize, MyBase.Shown
 		pnlOriginal.Width = CInt(Me.Width / 100 * pnlOriginalPercentageUsed)
 	End Sub
