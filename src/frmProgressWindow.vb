@@ -45,21 +45,21 @@ Public Class frmProgressWindow
             ErrorList = {}
             ' Value becomes index + 1 in Finally, so the bar reaches Maximum after the last image.
             ' With no images the loop body never runs.
-            prbTotalProgress.Maximum = .lvwImages.Items.Count
-            prbTotalProgress.Value = 0
+            ShowProgress(Sub() prbTotalProgress.Maximum = .lvwImages.Items.Count)
+            ShowProgress(Sub() prbTotalProgress.Value = 0)
             For intCurrentImage = 0 To .lvwImages.Items.Count - 1
                 Try
-                    lblCurrentImage.Text = .lvwImages.Items.Item(intCurrentImage).Text
+                    ShowProgress(Sub() lblCurrentImage.Text = .lvwImages.Items.Item(intCurrentImage).Text)
                     ' The per-image bar rises in steps of 10 up to the designer Maximum of 80,
                     ' which is set in Finally.
-                    prbCurrentImage.Value = 0
+                    ShowProgress(Sub() prbCurrentImage.Value = 0)
                     With ImageProcessor
                         'Get settings
                         Dim i As Integer, objProfile As Profile
                         objProfile = .RetrieveProfileSettings(MainWindowRef.ImageProfilesList(intCurrentImage))
 
                         'Update progress bar
-                        prbCurrentImage.Value = 10
+                        ShowProgress(Sub() prbCurrentImage.Value = 10)
 
                         'Get file path
                         strImagePath = MainWindowRef.lvwImages.Items(intCurrentImage).SubItems(6).Text
@@ -82,13 +82,13 @@ Public Class frmProgressWindow
                         End If
 
                         'Update progress bar
-                        prbCurrentImage.Value = 20
+                        ShowProgress(Sub() prbCurrentImage.Value = 20)
 
                         'Open the Image
                         .OpenImage(strImagePath, objProfile.Resize_ResizeImage)
 
                         'Update progress bar
-                        prbCurrentImage.Value = 30
+                        ShowProgress(Sub() prbCurrentImage.Value = 30)
 
                         'Resize the image
                         If objProfile.Resize_ResizeImage = True Then
@@ -97,7 +97,7 @@ Public Class frmProgressWindow
                         End If
 
                         'Update progress bar
-                        prbCurrentImage.Value = 40
+                        ShowProgress(Sub() prbCurrentImage.Value = 40)
 
                         'Apply the filters
                         Dim currentFilter As IFilter
@@ -109,7 +109,7 @@ Public Class frmProgressWindow
                         Next
 
                         'Update progress bar
-                        prbCurrentImage.Value = 50
+                        ShowProgress(Sub() prbCurrentImage.Value = 50)
 
                         'Nag if unregistered
                         If Registration.EncryptText(RegistryFunctions.LoadSetting("LicenseName", "", "Software\Image Converter & Resizer\Settings", False)) <> RegistryFunctions.LoadSetting("LicenseCode", "", "Software\Image Converter & Resizer\Settings", False) Then
@@ -141,7 +141,7 @@ Public Class frmProgressWindow
                         End If
 
                         'Update progress bar
-                        prbCurrentImage.Value = 60
+                        ShowProgress(Sub() prbCurrentImage.Value = 60)
 
                         'If overwriting original file, set temporary name
                         If objProfile.Rename_OverwriteExistingImage = True Then
@@ -155,7 +155,7 @@ Public Class frmProgressWindow
                         .SaveImage(strOutputLocation, strOutputFilename, objProfile.Convert_ConvertImage, objProfile.Convert_OutputFormat, objProfile.Convert_JPGSettings.Quality)
 
                         'Update progress bar
-                        prbCurrentImage.Value = 70
+                        ShowProgress(Sub() prbCurrentImage.Value = 70)
 
                         'Dispose of image object
                         ImageProcessor.Cleanup()
@@ -183,10 +183,10 @@ Public Class frmProgressWindow
                     Console.WriteLine(ex.ToString)
                 Finally
                     'Update progress bar
-                    prbCurrentImage.Value = 80
+                    ShowProgress(Sub() prbCurrentImage.Value = 80)
 
                     'Update total progress bar
-                    prbTotalProgress.Value = intCurrentImage + 1
+                    ShowProgress(Sub() prbTotalProgress.Value = intCurrentImage + 1)
                 End Try
             Next
             ProcessComplete = True
@@ -194,6 +194,15 @@ Public Class frmProgressWindow
             ' NotifyIcon_Click show the result on restore.
             If Me.Visible = True Then Me.Invoke(evtProcessCompleted, New Object() {New Object, New EventArgs})
         End With
+    End Sub
+
+    ''' <summary>
+    ''' The worker hands each change of the window's controls to the window's own thread: Mono
+    ''' paints them through libgdiplus, which fails when two threads draw at once. A window that
+    ''' was closed (Cancel) has no handle any more, and its progress is no longer shown.
+    ''' </summary>
+    Private Sub ShowProgress(ByVal Update As MethodInvoker)
+        If IsHandleCreated Then Me.Invoke(Update)
     End Sub
 
     Public Sub ProcessCompleted(ByVal sender As Object, ByVal e As EventArgs)

@@ -9,6 +9,10 @@ Public Class DialogCloser
     Public Seen As New List(Of Form)
     Public FileName As String
     ''' <summary>
+    ''' With Answer set, a message box is answered with the button of that caption instead.
+    ''' </summary>
+    Public Answer As String
+    ''' <summary>
     ''' A window is closed only once this answers True for it (by default at once).
     ''' </summary>
     Public CloseWhen As Func(Of Form, Boolean) = Function(Window) True
@@ -27,7 +31,10 @@ Public Class DialogCloser
             If Window.Modal AndAlso Not Seen.Contains(Window) AndAlso CloseWhen(Window) Then
                 Seen.Add(Window)
                 ' Closed after the tick, so that a message box opened while closing gets its turn.
-                If FileName IsNot Nothing AndAlso Window.GetType.Name = "DialogForm" Then
+                Dim Button As Button = Window.Controls.OfType(Of Button).FirstOrDefault(Function(Part) Part.Text.Replace("&", "") = Answer)
+                If Window.GetType.Name = "MessageBoxForm" AndAlso Button IsNot Nothing Then
+                    Window.BeginInvoke(New MethodInvoker(AddressOf Button.PerformClick))
+                ElseIf FileName IsNot Nothing AndAlso Window.GetType.Name = "DialogForm" Then
                     Window.BeginInvoke(New MethodInvoker(Sub() AnswerFileDialog(Window)))
                 Else
                     Window.BeginInvoke(New MethodInvoker(AddressOf Window.Close))

@@ -27,6 +27,8 @@ Public Class ProcessingTests
                 Window.ImageProfilesList(i) = Profiles(i)
             Next
             Dim Progress As New frmProgressWindow(Window)
+            ' A handle, so that the window takes its progress, without Load starting a second run.
+            Dim Handle As IntPtr = Progress.Handle
             Progress.ProcessImages()
             Assert.Equal(Images.Length, Progress.prbTotalProgress.Value)
             Dim Errors() As String = GetType(frmProgressWindow).GetField("ErrorList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Progress)
@@ -162,6 +164,39 @@ Public Class ProcessingTests
             Assert.Equal("Unable to open image. (gone.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
             Assert.True(File.Exists(Path.Combine(Folder, "kept (Modified).png")))
             Progress.Close()
+            Window.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsAfterTheCurrentImage()
+        Dim Folder As String = NewFolder()
+        Dim Sources As New List(Of String)
+        For i As Integer = 1 To 8
+            Sources.Add(MakeImage(Folder, "big" & i & ".png", 1600, 1200, Color.Teal, ImageFormat.Png))
+        Next
+        Dim Enlarge As CustomProfile = NewProfile(Folder, "%OriginalFilename% (Modified)")
+        Enlarge.Resize_ResizeImage = True
+        Enlarge.Resize_Units = 1
+        Enlarge.Resize_ImageWidth = 200
+        Enlarge.Resize_ImageHeight = 200
+        Using Closer As New DialogCloser
+            Closer.Answer = "Yes"
+            Dim Window As New frmAdvancedMode
+            Window.Show()
+            Window.ListviewFunctions.AddFiles(Sources.ToArray)
+            For i As Integer = 0 To Sources.Count - 1
+                Window.ImageProfilesList(i) = Enlarge
+            Next
+            Dim Progress As New frmProgressWindow(Window)
+            AddHandler Progress.Shown, Sub() Progress.BeginInvoke(New MethodInvoker(AddressOf Progress.cmdCancel.PerformClick))
+            Progress.ShowDialog(Window)
+            Assert.Equal("Are you sure you would like to cancel?", Closer.Messages.Last)
+            For Waited As Integer = 1 To 60
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Single(Directory.GetFiles(Folder, "*(Modified).png"))
             Window.Close()
         End Using
     End Sub
