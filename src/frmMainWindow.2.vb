@@ -9,8 +9,6 @@ Partial Public Class frmAdvancedMode
 	Inherits System.Windows.Forms.Form
 
 #Region "Menu, toolbar and context menu handles"
-    #Region "Edit Menu"
-#End Region
 
     ''' <summary>
     ''' Declared WithEvents so that Handles clauses follow whatever menu is assigned here. Assigning
@@ -32,15 +30,9 @@ Partial Public Class frmAdvancedMode
     Friend WithEvents mnuListContextMenu_Separator1 As System.Windows.Forms.MenuItem
     #End Region
 
-    #Region "Help Menu"
-    #End Region
-
 #End Region
 
 #Region "Fields"
-#Region "Controls"
-#End Region
-
     #Region "Contextmenus"
     #Region "ChooseLocationContextMenu"
     ''' <summary>
