@@ -42,6 +42,7 @@ Imports System.Drawing.Imaging
         ' pressed.
         Dim objFrmSettings As New SettingsDialog(Me)
         objFrmSettings.ShowDialog()
+        objFrmSettings.Dispose()
 
     End Function
 

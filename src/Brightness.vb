@@ -203,6 +203,7 @@
         ' show the settings dialog
         Dim dlgAdjutBrightness As New SettingsDialog(Me)
         dlgAdjutBrightness.ShowDialog()
+        dlgAdjutBrightness.Dispose()
     End Function
 
     ''' <summary>

@@ -27,7 +27,7 @@
     End Function
 
     Function DisplaySettings() Implements IFilter.DisplaySettings
-        Dim SettingsBox As SettingsDialog = New SettingsDialog(Me) : SettingsBox.ShowDialog()
+        Dim SettingsBox As SettingsDialog = New SettingsDialog(Me) : SettingsBox.ShowDialog() : SettingsBox.Dispose()
     End Function
 
     Function ApplyFilter(Optional ByRef objGraphics As Graphics = Nothing, Optional ByRef objOutputImage As Bitmap = Nothing) Implements IFilter.ApplyFilter

@@ -75,6 +75,7 @@ Public Class ListviewFunctions
                 .Filter = "Image Converter and Resizer List|*.icr"
                 .FileName = ""
                 .ShowDialog()
+                .Dispose()
                 If .FileName = "" Then Exit Function
                 CurrentList = .FileName
             End With
@@ -112,6 +113,7 @@ Public Class ListviewFunctions
             .Filter = "Image Converter and Resizer List|*.icr"
             .FileName = ""
             .ShowDialog()
+            .Dispose()
             If .FileName = "" Then Exit Function
         End With
 
@@ -167,7 +169,7 @@ Public Class ListviewFunctions
         Dim Fileinfo As FileInfo
         Dim FilesUBound As Integer
 
-        Dim OpeningFile As New OpenFileDialog
+        Using OpeningFile As New OpenFileDialog
 
         With OpeningFile
 
@@ -186,6 +188,7 @@ Public Class ListviewFunctions
             End If
 
         End With
+        End Using
 
         CustomStatusBarPanel.Maximum = Filenames.Length
         Statusbar.Panels(1).Text = " Adding File(s)..."
@@ -263,6 +266,7 @@ Public Class ListviewFunctions
                 ErrorsFound.lstErrors.Items.Add(errors(FilesUBound))
             Next
             ErrorsFound.ShowDialog()
+            ErrorsFound.Dispose()
         End If
 
     End Sub
@@ -274,7 +278,7 @@ Public Class ListviewFunctions
     Public Sub AddDirectory(ByVal LView As ListView, ByRef IMGList As ImageList, ByRef IMGProfileList As ArrayList, ByVal Statusbar As StatusBar, _
     ByVal CustomStatusBarPanel As CustomStatusBarPanel, Optional ByVal DirectoryPath As String = "")
 
-        Dim SelectingDirectory As New FolderBrowserDialog
+        Using SelectingDirectory As New FolderBrowserDialog
         SelectingDirectory.Description = "Browse to the directory that contains your images..." & vbNewLine & "Supported Filetypes: BMP, JPG, GIF, TIFF, PNG, ICO"
 
         Dim DirectoryInformation As DirectoryInfo, FilesUBound As Integer, fileinfo As FileInfo
@@ -319,6 +323,7 @@ Public Class ListviewFunctions
             AddFiles(LView, IMGList, IMGProfileList, Statusbar, CustomStatusBarPanel, ListofFiles)
         End If
 
+        End Using
     End Sub
 
     Public Sub FromClipboard(ByRef LView As ListView, ByRef IMGList As ImageList, ByRef IMGProfileList As ArrayList, ByVal Statusbar As StatusBar, _
@@ -328,7 +333,8 @@ Public Class ListviewFunctions
         Dim ClipboardLocation As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & _
         Path.DirectorySeparatorChar & "Image Converter & Resizer" & Path.DirectorySeparatorChar & "Clipboard (" & Format(Now, "Hmmss") & ").bmp"
 
-        If Clipboard.GetDataObject.GetDataPresent(DataFormats.Bitmap) Then
+        ' Mono gives no data object at all while nothing owns the clipboard.
+        If Not Clipboard.GetDataObject Is Nothing AndAlso Clipboard.GetDataObject.GetDataPresent(DataFormats.Bitmap) Then
             clip = DirectCast(Clipboard.GetDataObject.GetData(DataFormats.Bitmap, True), System.Drawing.Image)
             Dim ClipboardDir As New DirectoryInfo(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
             If Not ClipboardDir.Exists Then ClipboardDir.Create()

@@ -159,6 +159,7 @@
     Public Function DisplaySettings() As Object Implements IFilter.DisplaySettings
         Dim dlgRotateFlip As New SettingsDialog(Me)
         dlgRotateFlip.ShowDialog()
+        dlgRotateFlip.Dispose()
     End Function
 
     ''' <summary>

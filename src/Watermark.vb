@@ -35,6 +35,7 @@ Imports System.IO
     Public Function DisplaySettings() As Object Implements IFilter.DisplaySettings
         Dim objDialog As New SettingsDialog(Me)
         objDialog.ShowDialog()
+        objDialog.Dispose()
     End Function
 
     Public Function ApplyFilter(Optional ByRef objGraphics As System.Drawing.Graphics = Nothing, Optional ByRef objOutputImage As System.Drawing.Bitmap = Nothing) As Object Implements IFilter.ApplyFilter

@@ -39,6 +39,7 @@ Partial Public Class frmAdvancedMode
         If lBln_Check And lBln_TrialCrap Then
             Dim help As New frmHelp(Application.StartupPath & "\Content\TrialExpired.htm")
             help.ShowDialog(Me)
+            help.Dispose()
         Else
             Dim frmProgressWindow_Load As New frmProgressWindow(Me) 'Load up "Process Window"
             If lBln_Check Then
@@ -52,6 +53,9 @@ Partial Public Class frmAdvancedMode
                 If lInt_WinCount = 25 Then : frmProgressWindow_Load.lblUsesLeft.ForeColor = Color.Red : End If
             End If
             frmProgressWindow_Load.ShowDialog(Me)
+            ' Hide leaves the window behind its tray icon, whose click shows it again.
+            If Not frmProgressWindow_Load.NotifyIcon.Visible Then frmProgressWindow_Load.Dispose()
+            If frmProgressWindow_Load.DialogResult = DialogResult.Abort Then cmdExit_Click(Nothing, EventArgs.Empty)
         End If
     End Sub
 

@@ -76,6 +76,7 @@ Partial Public Class frmConvertSettings
         'Load the help screen.
         Dim objHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Convert%20Images.htm#convertsettings")
         objHelp.ShowDialog(Me)
+        objHelp.Dispose()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

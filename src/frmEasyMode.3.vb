@@ -89,6 +89,7 @@ Partial Public Class frmEasyMode
         If TrialChecked And TrialExpired Then
             Dim wndExpired As New frmHelp(Application.StartupPath & "\Content\TrialExpired.htm")
             wndExpired.ShowDialog(Me)
+            wndExpired.Dispose()
             Exit Sub
         End If
         ShowStep(6)
@@ -170,16 +171,18 @@ Partial Public Class frmEasyMode
     End Sub
 
     Private Sub cmdChooseOutputLocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdChooseOutputLocation.Click
-        Dim FolderBrowserDialog As New FolderBrowserDialog
-        FolderBrowserDialog.Description = "Choose Output Directory"
-        If Not FolderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK Then Exit Sub
-        txtOutputLocation.Text = FolderBrowserDialog.SelectedPath
+        Using FolderBrowserDialog As New FolderBrowserDialog
+            FolderBrowserDialog.Description = "Choose Output Directory"
+            If Not FolderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK Then Exit Sub
+            txtOutputLocation.Text = FolderBrowserDialog.SelectedPath
+        End Using
         SaveWizardSettings()
     End Sub
 
     Private Sub lnkOutputFilenameHelp_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkOutputFilenameHelp.LinkClicked
         Dim wndHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Output%20Files.htm")
         wndHelp.ShowDialog(Me)
+        wndHelp.Dispose()
     End Sub
 #End Region
 
@@ -266,6 +269,7 @@ Partial Public Class frmEasyMode
                 ErrorDialog.lstErrors.Items.Add(ErrorText)
             Next
             ErrorDialog.ShowDialog(Me)
+            ErrorDialog.Dispose()
         End If
     End Sub
 #End Region
@@ -349,16 +353,19 @@ Partial Public Class frmEasyMode
     Private Sub mnuHelpContextMenu_TipsandTricks_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpContextMenu_TipsandTricks.Click
         Dim wndTipsAndTricks As New frmTipsAndTricks
         wndTipsAndTricks.ShowDialog(Me)
+        wndTipsAndTricks.Dispose()
     End Sub
 
     Private Sub mnuHelpContextMenu_HowToUseCommandLine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpContextMenu_HowToUseCommandLine.Click
         Dim wndHelp As New frmHelp(Application.StartupPath & "\Content\CommandLine.htm")
         wndHelp.ShowDialog(Me)
+        wndHelp.Dispose()
     End Sub
 
     Private Sub mnuHelpContextMenu_Register_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpContextMenu_Register.Click
         Dim wndRegister As New frmRegister
         wndRegister.ShowDialog()
+        wndRegister.Dispose()
     End Sub
 
     Private Sub mnuHelpContextMenu_CheckForUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpContextMenu_CheckForUpdate.Click
@@ -368,6 +375,7 @@ Partial Public Class frmEasyMode
     Private Sub mnuHelpContextMenu_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpContextMenu_About.Click
         Dim wndAbout As New frmAbout
         wndAbout.ShowDialog()
+        wndAbout.Dispose()
     End Sub
 #End Region
 

@@ -21,6 +21,7 @@ Partial Public Class frmAdvancedMode
         If RegistryFunctions.LoadSetting("FirstTime", True, "Software\Image Converter & Resizer\Settings", False) = True Then
             Dim wndWelcome As New frmWelcome
             wndWelcome.ShowDialog(Me)
+            wndWelcome.Dispose()
             RegistryFunctions.SaveSetting("FirstTime", "False", 0, "", "Software\Image Converter & Resizer\Settings", False, False)
         End If
     End Sub
@@ -100,16 +101,19 @@ Partial Public Class frmAdvancedMode
     Private Sub mnuHelp_TipsAndTricks_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_TipsAndTricks.Click
         Dim wndTipsAndTricks As New frmTipsAndTricks
         wndTipsAndTricks.ShowDialog(Me)
+        wndTipsAndTricks.Dispose()
     End Sub
 
     Private Sub mnuHelp_HowToUseCommandLine_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_HowToUseCommandLine.Click
         Dim wndHelp As New frmHelp(Application.StartupPath & "\Content\CommandLine.htm")
         wndHelp.ShowDialog(Me)
+        wndHelp.Dispose()
     End Sub
 
     Private Sub mnuHelp_Register_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_Register.Click
         Dim wndRegister As New frmRegister
         wndRegister.ShowDialog()
+        wndRegister.Dispose()
     End Sub
 
     Private Sub mnuHelp_CheckForUpdate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelp_CheckForUpdate.Click
@@ -129,6 +133,7 @@ Partial Public Class frmAdvancedMode
     Private Sub mnuHelp_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp_About.Click
         Dim wndAbout As New frmAbout
         wndAbout.ShowDialog()
+        wndAbout.Dispose()
     End Sub
 #End Region
 #End Region
@@ -304,6 +309,7 @@ Partial Public Class frmAdvancedMode
         Dim wndPreview As New frmPreview(Me, lvwImages.Items.Item(lvwImages.SelectedIndices(0)).Index)
 
         wndPreview.ShowDialog()
+        wndPreview.Dispose()
     End Sub
 
     Private Sub cmdPreview_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdPreview.MouseDown
@@ -392,6 +398,7 @@ Partial Public Class frmAdvancedMode
     Private Sub cmdConvertSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdConvertSettings.Click
         Dim wndConvertSettings As New frmConvertSettings(Me)
         wndConvertSettings.ShowDialog()
+        wndConvertSettings.Dispose()
     End Sub
 #End Region
 
@@ -414,6 +421,7 @@ Partial Public Class frmAdvancedMode
     Private Sub lnkSelectPredefinedSize_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSelectPredefinedSize.LinkClicked
         Dim wndPredefinedSize As New frmPredefinedSize(Me)
         wndPredefinedSize.ShowDialog()
+        wndPredefinedSize.Dispose()
     End Sub
 #End Region
 
@@ -461,6 +469,7 @@ Partial Public Class frmAdvancedMode
     Private Sub cmdResizeSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdResizeSettings.Click
         Dim wndResizeSettings As New frmResizeSettings(Me)
         wndResizeSettings.ShowDialog()
+        wndResizeSettings.Dispose()
 
         ' Refreshes after the dialog closes, because the settings dialog can change what the
         ' resize panel shows.
@@ -483,6 +492,7 @@ Partial Public Class frmAdvancedMode
         ' for spaces, and the .chm file is expected next to the executable.
         Dim wndHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Output%20Files.htm")
         wndHelp.ShowDialog(Me)
+        wndHelp.Dispose()
     End Sub
 #End Region
 
@@ -530,6 +540,7 @@ Partial Public Class frmAdvancedMode
     Private Sub hlpFilters_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles hlpFilters.LinkClicked
         Dim wndHelp As New frmHelp("mk:@MSITStore:" & Application.StartupPath & "\Image Converter & Resizer.chm::/Pages/Apply%20Filters.htm")
         wndHelp.ShowDialog(Me)
+        wndHelp.Dispose()
     End Sub
 #End Region
 

@@ -216,6 +216,7 @@ Public Class frmProgressWindow
                 ErrorDialog.lstErrors.Items.Add(ErrorList(i))
             Next
             ErrorDialog.ShowDialog(MainWindowRef)
+            ErrorDialog.Dispose()
         End If
     End Sub
 
@@ -243,6 +244,7 @@ Public Class frmProgressWindow
     Private Sub lnkMoreInfo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMoreInfo.LinkClicked
         Dim InfoPage As New frmHelp(Application.StartupPath & "\Content\OrderInformation.htm")
         InfoPage.ShowDialog(Me)
+        InfoPage.Dispose()
     End Sub
 
     Private Sub lnkCreateNewList_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCreateNewList.LinkClicked
@@ -251,7 +253,9 @@ Public Class frmProgressWindow
     End Sub
 
     Private Sub lnkCloseApplication_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCloseApplication.LinkClicked
-        MainWindowRef.cmdExit_Click(Nothing, EventArgs.Empty)
+        ' Application.Exit inside this window's ShowDialog would end only the dialog's loop on Mono:
+        ' Abort closes the window, and the code that showed it ends the program.
+        Me.DialogResult = DialogResult.Abort
     End Sub
 
     Private Sub NotifyIcon_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NotifyIcon.Click
@@ -262,5 +266,7 @@ Public Class frmProgressWindow
         End If
         ' ShowDialog makes the window modal again, as it was before hiding.
         Me.ShowDialog(MainWindowRef)
+        If Not NotifyIcon.Visible Then Me.Dispose()
+        If Me.DialogResult = DialogResult.Abort Then MainWindowRef.cmdExit_Click(Nothing, EventArgs.Empty)
     End Sub
 End Class

@@ -50,6 +50,7 @@ Public Class frmRegister
         ' beside the executable.
         Dim frmLocalHelp As New frmHelp(Application.StartupPath & "\Content\OrderInformation.htm")
         frmLocalHelp.ShowDialog(Me)
+        frmLocalHelp.Dispose()
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click

@@ -88,6 +88,7 @@ Public Class frmResizeSettings
         ' The help file must sit in the program's startup folder.
         Dim HelpWindow As New frmHelp("mk:@MSITStore:" & StartupPath & "\Image Converter & Resizer.chm::/Pages/Resize%20Images.htm#resizesettings")
         HelpWindow.ShowDialog(Me) ' Show the help window
+        HelpWindow.Dispose()
 
     End Sub
 

@@ -64,6 +64,7 @@ Public Class frmWelcome
 		' ShowDialog blocks until the help form closes, so this form closes only after the tour
 		' ends.
 		HelpForm.ShowDialog(Me)																					'Displays form as a modal
+		HelpForm.Dispose()
 		' Closing runs from here with QuickTourSelected already True, so the reminder is skipped.
 		cmdStartProgram_Click(Nothing, EventArgs.Empty)															'Force start the program
 
