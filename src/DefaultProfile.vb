@@ -20,4 +20,13 @@ Public Class DefaultProfile
         End If
         Return CurrentInstance
     End Function
+
+    ''' <summary>
+    ''' A list that is opened brings its own Default setting, which then is the one that every
+    ''' Default row, old and new, uses.
+    ''' </summary>
+    <System.Runtime.Serialization.OnDeserialized()> _
+    Private Sub OnDeserialized(ByVal context As System.Runtime.Serialization.StreamingContext)
+        CurrentInstance = Me
+    End Sub
 End Class

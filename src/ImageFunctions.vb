@@ -128,6 +128,8 @@ Public Class ImageFunctions
         Dim IntHeight, IntWidth As Integer
         Dim ConversionOutcome As Boolean
         Try
+            ' libgdiplus reports no resolution for images saved without one, where GDI+ reports 96 dpi.
+            If InputImage.HorizontalResolution = 0 Or InputImage.VerticalResolution = 0 Then CType(InputImage, Bitmap).SetResolution(96, 96)
             'Check the units selected, if needed convert to pixel counts
             If Units = 0 Then
                 'Pixels - no conversion needed

@@ -23,8 +23,13 @@ Public Class ListviewFunctions
         SetCurrentList(SaveList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel, NewList))
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no SelectedIndexChanged when the rows go, so the window is told that nothing
+    ''' is selected any more, here and in ClearList.
+    ''' </summary>
     Public Sub OpenList()
         SetCurrentList(OpenList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel))
+        Window.lvwImages_SelectedIndexChanged(Nothing, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -54,6 +59,7 @@ Public Class ListviewFunctions
 
     Public Sub ClearList(ByVal AskConfirmation As Boolean)
         ClearList(Window.lvwImages, Window.ImageList, Window.ImageProfilesList, Window.StatusBar, Window.CustomStatusBarPanel, AskConfirmation)
+        Window.lvwImages_SelectedIndexChanged(Nothing, EventArgs.Empty)
     End Sub
 
     Public Sub ShowFileProperties()

@@ -58,8 +58,11 @@ Public Class LoadSettings
             .optDefineWidthOnly.Checked = CurrentProfile.Resize_DefineImageWidthOnly
             .txtHeight.Text = CurrentProfile.Resize_ImageHeight
             .optDefineHeightOnly.Checked = CurrentProfile.Resize_DefineImageHeightOnly
+            ' The dialog edits its own copy, so that Cancel leaves the profile as it was.
             If Not ResizeSettingsRef Is Nothing Then
-                ResizeSettingsRef.ResizeSettings = CurrentProfile.Resize_Settings
+                ResizeSettingsRef.ResizeSettings.ConstrainProportions = CurrentProfile.Resize_Settings.ConstrainProportions
+                ResizeSettingsRef.ResizeSettings.ResampleImage = CurrentProfile.Resize_Settings.ResampleImage
+                ResizeSettingsRef.ResizeSettings.ResampleMethod = CurrentProfile.Resize_Settings.ResampleMethod
             End If
             ' These three controls appear only when proportions are constrained. UpdateResizeGUI
             ' uses their Visible state to decide whether width or height is editable.

@@ -15,6 +15,7 @@ Partial Public Class frmAdvancedMode
         StatusBar.Panels(2) = CustomStatusBarPanel
 
         lblErrorText.Text = "Please, select one or more images that use the same setting." & vbCrLf & "You may also choose a new setting for the selected images." & vbCrLf & vbCrLf & "If you have selected multiple images that use the Custom setting," & vbCrLf & "make sure that they contain the exact same settings..."
+        lblEmptyListWarning.Text = "Your list is empty." & vbCrLf & vbCrLf & "Please, add one or more images to your list first." & vbCrLf & "Click on the ""Add File(s)"" button beside the list, use the ""File"" menu," & vbCrLf & "or drag and drop your images onto the list..."
 
         ' The welcome dialog is shown once. The flag is saved as the string "False" only after the
         ' dialog has closed.
@@ -174,7 +175,7 @@ Partial Public Class frmAdvancedMode
     ''' Both options are shown only when every selected item has the same setting text. A mixed
     ''' selection clears both options so that no single profile is shown as current.
     ''' </summary>
-    Private Sub lvwImages_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwImages.SelectedIndexChanged
+    Public Sub lvwImages_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwImages.SelectedIndexChanged
         Dim i As Integer
         Dim lviEachItem As String = ""
         Dim lviDifferentSettings As Boolean = False

@@ -59,10 +59,11 @@ Public Class frmPreview
 			Dim ImageFunctionsReference As ImageFunctions = New ImageFunctions()
 			ImageFunctionsReference.GeneratePreview(MainWindowRef, ListIndex)
 
+			' The panes show 32bpp copies: Mono paints no 24bpp image (JPEG, BMP) that FromFile loaded.
 			OriginalImage = Bitmap.FromFile(MainWindowRef.lvwImages.Items(ListIndex).SubItems(6).Text)
-			imgOriginal.Image = OriginalImage
+			imgOriginal.Image = New Bitmap(OriginalImage)
 			PreviewImage = CType(Bitmap.FromFile(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Image Converter & Resizer", "Preview.img")), System.Drawing.Bitmap)
-			imgPreview.Image = PreviewImage
+			imgPreview.Image = New Bitmap(PreviewImage)
 
 			pnlProgress.Visible = False
 		Catch ex As Exception
