@@ -45,8 +45,9 @@ Public Class AdvancedModeTests
             GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.lvwImages, New Object() {New DragEventArgs(Data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
             Assert.Equal("two.bmp", Window.lvwImages.Items(1).Text)
 
-            ' Mono reads no image from the clipboard, so the program's own refusal is what shows here.
-            Clipboard.SetImage(New Bitmap(12, 8))
+            ' Mono gives no data object for a clipboard that nothing owns.
+            Clipboard.Clear()
+            Assert.Null(Clipboard.GetDataObject)
             Window.mnuFile_AddFiles_FromClipboard.PerformClick()
             Assert.Equal("Your Clipboard does not contain a valid image file!", Closer.Messages.Single)
             Assert.Equal(2, Window.lvwImages.Items.Count)
@@ -98,22 +99,67 @@ Public Class AdvancedModeTests
             Custom.Resize_ImageWidth = 640
             Window.ImageProfilesList(1) = Custom
             Window.lvwImages.Items(1).SubItems(1).Text = "Custom"
+            DefaultProfile.GetInstance.Convert_OutputFormat = 2
 
             Closer.FileName = ListFile
             Window.mnuFile_SaveListAs.PerformClick()
             Assert.Equal(ListFile, Window.CurrentList)
             Assert.Equal("Image Converter & Resizer - " & ListFile, Window.Text)
 
+            ' The Default setting changed after the list was saved; the list brings its own back.
+            DefaultProfile.GetInstance.Convert_OutputFormat = 3
             Window.ListviewFunctions.ClearList(False)
             Window.mnuFile_OpenList.PerformClick()
             Assert.Equal(New String() {"first.png", "second.gif"}, Window.lvwImages.Items.Cast(Of ListViewItem).Select(Function(Row) Row.Text).ToArray)
             Assert.Equal(2, Window.ImageList.Images.Count)
-            Assert.IsType(Of DefaultProfile)(Window.ImageProfilesList(0))
+            Assert.Same(DefaultProfile.GetInstance, Window.ImageProfilesList(0))
+            Assert.Equal(2, DefaultProfile.GetInstance.Convert_OutputFormat)
             Dim Opened As CustomProfile = Window.ImageProfilesList(1)
             Assert.False(Opened.Resize_ObtainFromDefaults)
             Assert.Equal(640L, Opened.Resize_ImageWidth)
             Assert.Equal(7, Opened.Filter_FilterList.Count)
             Assert.Equal(" Items in list: 2", Window.StatusBar.Panels(1).Text)
+            Window.ListviewFunctions.AddFiles(New String() {First})
+            Assert.Same(DefaultProfile.GetInstance, Window.ImageProfilesList(2))
+            Window.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyListOrOneWithNoSelectionShowsNoImagesSettings()
+        Dim Folder As String = NewFolder()
+        Using Closer As New DialogCloser
+            Closer.Answer = "Yes"
+            Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.png", 8, 8, Color.White, ImageFormat.Png))
+            Assert.True(Window.pnlConvert.Visible)
+            Window.mnuEdit_RemoveItems_ClearList.PerformClick()
+            Assert.True(Window.pnlError.Visible And Window.lblEmptyListWarning.Visible)
+            Assert.StartsWith("Your list is empty.", Window.lblEmptyListWarning.Text)
+            Assert.False(Window.optDefault.Checked Or Window.optCustom.Checked)
+            ClickOn(Window.cmdConvert)
+            Assert.False(Window.pnlConvert.Visible)
+
+            Window.ListviewFunctions.AddFiles(New String() {MakeImage(Folder, "b.png", 8, 8, Color.White, ImageFormat.Png)})
+            Closer.FileName = Path.Combine(Folder, "one.icr")
+            Window.mnuFile_SaveListAs.PerformClick()
+            Window.mnuFile_OpenList.PerformClick()
+            Assert.Equal(1, Window.lvwImages.Items.Count)
+            Assert.True(Window.pnlError.Visible And Window.lblErrorText.Visible)
+            ClickOn(Window.cmdRename)
+            Assert.False(Window.pnlRename.Visible)
+            Window.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilePropertiesShowsTheSelectedImagesFile()
+        Dim Picture As String = MakeImage(NewFolder(), "photo.png", 20, 10, Color.Red, ImageFormat.Png)
+        Using Closer As New DialogCloser
+            Dim Window As frmAdvancedMode = OpenWindow(Closer, Picture)
+            Window.mnuView_FileProperties.PerformClick()
+            Dim Shown As String = Closer.Messages.Last
+            Assert.StartsWith("Name: photo.png" & vbCrLf & "Folder: " & Path.GetDirectoryName(Picture) & vbCrLf, Shown)
+            Assert.Contains("Size: " & Format(New FileInfo(Picture).Length, "#,##0") & " bytes" & vbCrLf & "Type: PNG File", Shown)
             Window.Close()
         End Using
     End Sub
@@ -166,6 +212,14 @@ Public Class AdvancedModeTests
             Assert.False(Custom.Resize_ObtainFromDefaults)
             Assert.True(Custom.Resize_ResizeImage)
             Assert.Equal(640L, Custom.Resize_ImageWidth)
+
+            Dim Cancelled As New frmResizeSettings(Window)
+            Cancelled.Show()
+            Cancelled.chkConstrainProportions.Checked = True
+            Cancelled.chkResampleImage.Checked = False
+            Cancelled.cmdCancel.PerformClick()
+            Assert.False(Custom.Resize_Settings.ConstrainProportions)
+            Assert.True(Custom.Resize_Settings.ResampleImage)
 
             Dim Resampling As New frmResizeSettings(Window)
             Resampling.Show()
@@ -234,24 +288,29 @@ Public Class AdvancedModeTests
     Public Sub PreviewShowsTheOriginalBesideTheProcessedImage()
         Dim Folder As String = NewFolder()
         Using Closer As New DialogCloser
-            Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.png", 40, 30, Color.FromArgb(10, 20, 30), ImageFormat.Png))
-            Dim Custom As New CustomProfile
-            Custom.Convert_ObtainFromDefaults = False
-            Custom.Resize_ObtainFromDefaults = False
-            Custom.Filter_ObtainFromDefaults = False
+            Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.jpg", 40, 30, Color.FromArgb(10, 20, 30), ImageFormat.Jpeg))
+            Dim Custom As CustomProfile = NewProfile(Folder, "unused")
             CType(Custom.Filter_FilterList(2), IFilter).CheckedState = CheckState.Checked
             Window.ImageProfilesList(0) = Custom
             Dim Preview As New frmPreview(Window, 0)
             Preview.Show()
+            Dim Original As PictureBox = Preview.Controls.Find("imgOriginal", True).OfType(Of PictureBox).Single
             Dim Shown As PictureBox = Preview.Controls.Find("imgPreview", True).OfType(Of PictureBox).Single
-            Dim Waited As Integer = 0
-            While Shown.Image Is Nothing And Waited < 100
+            For Waited As Integer = 1 To 100
                 Application.DoEvents()
                 Threading.Thread.Sleep(50)
-                Waited += 1
-            End While
-            Assert.Equal(Color.FromArgb(245, 235, 225).ToArgb, CType(Shown.Image, Bitmap).GetPixel(5, 5).ToArgb)
-            Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb, CType(Preview.Controls.Find("imgOriginal", True).OfType(Of PictureBox).Single.Image, Bitmap).GetPixel(5, 5).ToArgb)
+                If Shown.Image IsNot Nothing And Waited > 10 Then Exit For
+            Next
+            ' What the panes paint on the screen, a JPEG's colours give or take a few.
+            For Each Pane As KeyValuePair(Of PictureBox, Color) In New Dictionary(Of PictureBox, Color) From {{Original, Color.FromArgb(10, 20, 30)}, {Shown, Color.FromArgb(245, 235, 225)}}
+                Using Screen As New Bitmap(1, 1)
+                    Using Painter As Graphics = Graphics.FromImage(Screen)
+                        Painter.CopyFromScreen(Pane.Key.PointToScreen(New Point(5, 5)), Point.Empty, New Size(1, 1))
+                    End Using
+                    Dim Painted As Color = Screen.GetPixel(0, 0)
+                    Assert.True(Math.Abs(CInt(Painted.R) - Pane.Value.R) + Math.Abs(CInt(Painted.G) - Pane.Value.G) + Math.Abs(CInt(Painted.B) - Pane.Value.B) < 20, Pane.Key.Name & ": " & Painted.ToString)
+                End Using
+            Next
             Preview.Close()
             Window.Close()
         End Using
@@ -275,6 +334,49 @@ Public Class AdvancedModeTests
     End Sub
 
     <Fact>
+    Public Sub ClosedWindowsAreDisposedSoThatTheirFinalizersLeaveTheProgramRunning()
+        Dim Windows() As Form = ShowAndCloseWindows()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Application.DoEvents()
+        Assert.Equal(Windows, Application.OpenForms.Cast(Of Form).ToArray)
+        For Each Window As Form In Windows
+            Window.Close()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Opens and closes each window of both modes as the user does, and leaves their main
+    ''' windows open; nothing else keeps the closed windows.
+    ''' </summary>
+    Private Function ShowAndCloseWindows() As Form()
+        Dim Folder As String = NewFolder()
+        Using Closer As New DialogCloser
+            Closer.CloseWhen = WhenProcessed()
+            Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.png", 40, 30, Color.Red, ImageFormat.Png), Path.Combine(Folder, "missing.png"))
+            Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
+            Window.mnuHelp_HowToUseCommandLine.PerformClick()
+            Window.mnuHelp_TipsAndTricks.PerformClick()
+            Window.mnuHelp_About.PerformClick()
+            Window.mnuHelp_Register.PerformClick()
+            Window.mnuFile_OpenList.PerformClick()
+            ClickOn(Window.cmdResize)
+            Window.chkResizeImage.Checked = True
+            Window.cmdResizeSettings.PerformClick()
+            Window.chkResizeImage.Checked = False
+            Window.cmdProcess.PerformClick()
+            Dim Wizard As New frmEasyMode
+            Wizard.Show()
+            Wizard.mnuHelpContextMenu_HowToUseCommandLine.PerformClick()
+            Wizard.mnuHelpContextMenu_About.PerformClick()
+            ' Mono's own message boxes and file dialogs keep their forms; the program's are disposed.
+            Assert.Empty(Closer.Seen.Where(Function(Shown) Shown.GetType.Assembly Is GetType(frmHelp).Assembly AndAlso Not Shown.IsDisposed))
+            Closer.Seen.Clear()
+            Return New Form() {Window, Wizard}
+        End Using
+    End Function
+
+    <Fact>
     Public Sub RegisterRefusesAWrongCode()
         Using Closer As New DialogCloser
             Dim Register As New frmRegister
@@ -292,16 +394,16 @@ Public Class AdvancedModeTests
     <Fact>
     Public Sub ClosingRemovesTemporaryFilesButKeepsTheTrialCounter()
         Dim DataFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Image Converter & Resizer")
-        Directory.CreateDirectory(DataFolder)
-        Dim Counter As String = Path.Combine(DataFolder, "icr.conf")
-        Dim CounterExisted As Boolean = File.Exists(Counter)
-        If Not CounterExisted Then File.WriteAllText(Counter, "")
-        File.WriteAllText(Path.Combine(DataFolder, "Preview.img"), "")
+        Dim Folder As String = NewFolder()
         Using Closer As New DialogCloser
-            OpenWindow(Closer).Close()
+            Closer.CloseWhen = WhenProcessed()
+            Dim Window As frmAdvancedMode = OpenWindow(Closer, MakeImage(Folder, "a.png", 8, 8, Color.Red, ImageFormat.Png))
+            Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
+            Window.cmdProcess.PerformClick()
+            File.WriteAllText(Path.Combine(DataFolder, "Preview.img"), "")
+            Window.Close()
         End Using
-        Assert.Equal(New String() {Counter}, Directory.GetFiles(DataFolder))
-        If Not CounterExisted Then File.Delete(Counter)
+        Assert.Equal(New String() {Path.Combine(DataFolder, "icr.conf")}, Directory.GetFiles(DataFolder))
     End Sub
 
 End Class

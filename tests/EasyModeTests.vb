@@ -104,9 +104,9 @@ Public Class EasyModeTests
 
     <Fact>
     Public Sub ProcessingWritesEachImageAndOffersItsFolders()
-        Dim First As String = MakeImage(NewFolder(), "first.png", 40, 20, Color.FromArgb(200, 100, 50), ImageFormat.Png)
+        Dim First As String = MakeImage(NewFolder(), "first.png", 400, 200, Color.FromArgb(200, 100, 50), ImageFormat.Png)
         Dim SecondFolder As String = NewFolder()
-        Dim Second As String = MakeImage(SecondFolder, "second.bmp", 10, 30, Color.FromArgb(200, 100, 50), ImageFormat.Bmp)
+        Dim Second As String = MakeImage(SecondFolder, "second.bmp", 60, 180, Color.FromArgb(200, 100, 50), ImageFormat.Bmp)
         Dim Missing As String = MakeImage(SecondFolder, "missing.png", 10, 10, Color.Red, ImageFormat.Png)
         Using Closer As New DialogCloser
             Dim Wizard As frmEasyMode = OpenWizard(First, Second, Missing)
@@ -125,27 +125,33 @@ Public Class EasyModeTests
             Wizard.chkOverwriteExistingImage.Checked = False
             Wizard.txtOutputFilename.Text = "%OriginalFilename% done"
 
-            Wizard.ShowStep(6)
-            Wizard.ProcessImages()
+            ' Through the wizard's steps to Process, behind the trial check, which counts this run.
+            Dim Before As Integer, After As Integer, Trial As Boolean, Refused As Boolean
+            frmAdvancedMode.CheckTrial(Before, Trial, Refused)
+            For i As Integer = 1 To 5
+                Wizard.cmdNext.PerformClick()
+            Next
+            frmAdvancedMode.CheckTrial(After, Trial, Refused)
+            Assert.Equal(Before + 2, After)
             Assert.Equal(3, Wizard.prbTotalProgress.Value)
             Assert.Equal("Unable to open image. (missing.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
             Using Saved As New Bitmap(Path.Combine(Path.GetDirectoryName(First), "first done.png"))
                 Assert.True(ImageFormat.Png.Equals(Saved.RawFormat))
-                Assert.Equal(New Size(20, 10), Saved.Size)
-                Dim Pixel As Color = Saved.GetPixel(15, 8)
+                Assert.Equal(New Size(200, 100), Saved.Size)
+                Dim Pixel As Color = Saved.GetPixel(150, 80)
                 Assert.True(Pixel.R = Pixel.G And Pixel.G = Pixel.B)
+                ' The trial notice's black box at the top left.
+                Assert.InRange(CInt(Saved.GetPixel(2, 16).R), 0, 40)
             End Using
             Using Saved As New Bitmap(Path.Combine(SecondFolder, "second done.png"))
-                Assert.Equal(New Size(5, 15), Saved.Size)
+                Assert.Equal(New Size(30, 90), Saved.Size)
             End Using
             Assert.Equal(New String() {Path.GetDirectoryName(First), SecondFolder}, Wizard.lstOutputLocations.Items.Cast(Of String).ToArray)
 
-            Wizard.ShowStep(7)
             Assert.True(Wizard.pnlOperationComplete.Visible And Not Wizard.cmdNext.Enabled)
-            Dim LinkClicked As Reflection.MethodInfo = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            LinkClicked.Invoke(Wizard.lnkOpenOutputFolder, New Object() {New LinkLabelLinkClickedEventArgs(Wizard.lnkOpenOutputFolder.Links(0))})
+            LinkClicked(Wizard.lnkOpenOutputFolder)
             Assert.True(Wizard.lstOutputLocations.Visible And Wizard.cmdOpenFolder.Visible)
-            LinkClicked.Invoke(Wizard.lnkCreateNewList, New Object() {New LinkLabelLinkClickedEventArgs(Wizard.lnkCreateNewList.Links(0))})
+            LinkClicked(Wizard.lnkCreateNewList)
             Assert.Equal(0, Wizard.lvwImages.Items.Count)
             Assert.Equal(0, Wizard.ImageProfilesList.Count)
             Assert.True(Wizard.pnlStep1.Visible And Not Wizard.lstOutputLocations.Visible)

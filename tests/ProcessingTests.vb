@@ -1,19 +1,10 @@
+<Assembly: TestCollectionOrderer("Image_Converter_and_Resizer.Tests.TrialRunsLast", "ImageConverterandResizer.Tests")>
+
 ''' <summary>
 ''' Processing, through frmProgressWindow.ProcessImages as the window runs it, reading back the
-''' files it writes; and the trial check that both modes run before it.
+''' files it writes.
 ''' </summary>
 Public Class ProcessingTests
-
-    Private Function NewProfile(ByVal Folder As String, ByVal Filename As String) As CustomProfile
-        Dim Settings As New CustomProfile
-        Settings.Convert_ObtainFromDefaults = False
-        Settings.Resize_ObtainFromDefaults = False
-        Settings.Rename_ObtainFromDefaults = False
-        Settings.Filter_ObtainFromDefaults = False
-        Settings.Rename_Location = Folder
-        Settings.Rename_Filename = Filename
-        Return Settings
-    End Function
 
     ''' <summary>
     ''' Runs the progress window's own processing on the images, each with its profile.
@@ -140,6 +131,18 @@ Public Class ProcessingTests
             End Using
             File.Delete(Path.Combine(Folder, "out.png"))
         Next
+        ' BMPs, and JPEGs saved without a density, report none: 96 dpi is taken for them.
+        For Each Source In New String() {MakeImage(Folder, "plain.bmp", 30, 30, Color.Red, ImageFormat.Bmp), MakeImage(Folder, "plain.jpg", 30, 30, Color.Red, ImageFormat.Jpeg)}
+            Dim Processor As New ImageFunctions
+            Processor.OpenImage(Source, True)
+            Processor.ResizeImage(4, 2.0, 1.0, False, True)
+            Processor.SaveImage(Folder, "out.png", True, 4)
+            Processor.Cleanup()
+            Using Saved As New Bitmap(Path.Combine(Folder, "out.png"))
+                Assert.Equal(New Size(192, 96), Saved.Size)
+            End Using
+            File.Delete(Path.Combine(Folder, "out.png"))
+        Next
     End Sub
 
     <Fact>
@@ -156,9 +159,11 @@ Public Class ProcessingTests
             File.Delete(Gone)
             Dim Progress As New frmProgressWindow(Window)
             Progress.Show()
-            While Progress.cmdCancel.Text <> "&Close"
+            Dim Waited As Integer = 0
+            While Progress.cmdCancel.Text <> "&Close" And Waited < 1500
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
+                Waited += 1
             End While
             Assert.True(Progress.pnlOperationComplete.Visible)
             Assert.Equal("Unable to open image. (gone.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
@@ -166,6 +171,45 @@ Public Class ProcessingTests
             Progress.Close()
             Window.Close()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDoneWindowsCloseLinkEndsTheProgram()
+        Dim Folder As String = NewFolder()
+        Dim Picture As String = MakeImage(Folder, "a.png", 10, 10, Color.Red, ImageFormat.Png)
+        Dim WindowLeftToTheEnd As Boolean = False
+        ' The window's loop on a thread of its own, as Loader.Main runs it. Timers act as the user:
+        ' one presses Process, the other clicks the link once processing is done. Mono ends no
+        ' program from inside the dialog's own loop, so the window must outlive the dialog.
+        Dim Program As New Threading.Thread(Sub()
+                                                Dim Closer As New DialogCloser
+                                                Closer.CloseWhen = Function(Shown) Not TypeOf Shown Is frmProgressWindow
+                                                Dim Window As New frmAdvancedMode
+                                                Dim Start As New Timer, User As New Timer
+                                                AddHandler Start.Tick, Sub()
+                                                                           Start.Dispose()
+                                                                           Window.ListviewFunctions.AddFiles(New String() {Picture})
+                                                                           Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
+                                                                           User.Start()
+                                                                           Window.cmdProcess.PerformClick()
+                                                                       End Sub
+                                                AddHandler User.Tick, Sub()
+                                                                          Dim Progress As frmProgressWindow = Application.OpenForms.OfType(Of frmProgressWindow).FirstOrDefault
+                                                                          If Progress Is Nothing OrElse Not Progress.pnlOperationComplete.Visible Then Exit Sub
+                                                                          User.Dispose()
+                                                                          Closer.Dispose()
+                                                                          AddHandler Progress.FormClosed, Sub() WindowLeftToTheEnd = Not Window.IsDisposed
+                                                                          LinkClicked(Progress.lnkCloseApplication)
+                                                                      End Sub
+                                                Start.Start()
+                                                Application.Run(Window)
+                                            End Sub)
+        Program.SetApartmentState(Threading.ApartmentState.STA)
+        Program.IsBackground = True
+        Program.Start()
+        Assert.True(Program.Join(30000), "the program still runs")
+        Assert.True(WindowLeftToTheEnd)
+        Assert.True(File.Exists(Path.Combine(Folder, "a (Modified).png")))
     End Sub
 
     <Fact>
@@ -201,11 +245,19 @@ Public Class ProcessingTests
         End Using
     End Sub
 
+End Class
+
+''' <summary>
+''' The trial check that both modes run before processing. It uses up the trial, so it runs after
+''' every other test (TrialRunsLast), and counts on from the uses that they counted.
+''' </summary>
+Public Class TrialTests
+
     <Fact>
     Public Sub TheTrialCountsEachRunAndRefusesTheTwentySixth()
         Dim Folder As String = NewFolder()
         Using Closer As New DialogCloser
-            Closer.CloseWhen = Function(Shown) Not TypeOf Shown Is frmProgressWindow OrElse CType(Shown, frmProgressWindow).cmdCancel.Text = "&Close"
+            Closer.CloseWhen = WhenProcessed()
             Dim Window As New frmAdvancedMode
             Window.Show()
             Window.cmdProcess.PerformClick()
@@ -214,13 +266,15 @@ Public Class ProcessingTests
             Window.ImageProfilesList(0) = NewProfile(Folder, "run")
 
             Window.cmdProcess.PerformClick()
-            Dim FirstRun As frmProgressWindow = Closer.Seen.Last
-            Assert.Equal("You have 24 uses left in your Trial Period.", FirstRun.lblUsesLeft.Text)
+            Dim FirstRun As frmProgressWindow = Closer.Seen.OfType(Of frmProgressWindow).Single
             Assert.True(File.Exists(Path.Combine(Folder, "run (1).png")))
+            Dim Count As Integer = 25 - CInt(Split(FirstRun.lblUsesLeft.Text)(2))
+            Assert.InRange(Count, 1, 24)
+            Assert.Equal("You have " & (25 - Count) & " uses left in your Trial Period.", FirstRun.lblUsesLeft.Text)
 
-            ' Runs 2 to 25 count up one by one; the run after the last is refused.
-            Dim Count As Integer, Trial As Boolean, Refused As Boolean
-            For Run As Integer = 2 To 25
+            ' The runs after it count up one by one to the 25th; the run after that is refused.
+            Dim Trial As Boolean, Refused As Boolean
+            For Run As Integer = Count + 1 To 25
                 frmAdvancedMode.CheckTrial(Count, Trial, Refused)
                 Assert.Equal(Run, Count)
                 Assert.True(Trial And Not Refused)
@@ -234,4 +288,15 @@ Public Class ProcessingTests
         End Using
     End Sub
 
+End Class
+
+''' <summary>
+''' Orders the test classes as xunit does, but for TrialTests, which comes last.
+''' </summary>
+Public Class TrialRunsLast
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(ByVal Collections As IEnumerable(Of Abstractions.ITestCollection)) As IEnumerable(Of Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return Collections.OrderBy(Function(Collection) Collection.DisplayName.EndsWith(GetType(TrialTests).FullName))
+    End Function
 End Class
