@@ -162,9 +162,9 @@ Partial Public Class frmAdvancedMode
         Dim i As Integer
         For i = 0 To lvwImages.SelectedItems.Count - 1
             lvwImages.Items.Item(lvwImages.SelectedItems(i).Index).SubItems(1).Text = "Custom"
-            ' Each selected image gets its own new CustomProfile. Any custom values it had before
-            ' are discarded, and the images do not share settings afterwards.
-            ImageProfilesList.Item(lvwImages.SelectedItems(i).Index) = New CustomProfile()
+            ' An image that uses Custom already keeps its settings; each other one gets its own new
+            ' CustomProfile, and the images do not share settings afterwards.
+            If Not TypeOf ImageProfilesList.Item(lvwImages.SelectedItems(i).Index) Is CustomProfile Then ImageProfilesList.Item(lvwImages.SelectedItems(i).Index) = New CustomProfile()
         Next
         UpdateGUI.UpdateAll()
     End Sub

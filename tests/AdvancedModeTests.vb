@@ -178,6 +178,10 @@ Public Class AdvancedModeTests
             Assert.Equal("Configure Custom Settings", Window.lblConfigureSettings.Text)
             Assert.True(Window.chkObtainConvertSettingsFromDefaults.Visible)
             Assert.False(Window.chkConvertImage.Enabled)
+            ' Choosing Custom again keeps the image's own settings.
+            Dim Custom As Object = Window.ImageProfilesList(0)
+            Window.optCustom.PerformClick()
+            Assert.Same(Custom, Window.ImageProfilesList(0))
 
             ' A selection mixing both settings shows neither, and no settings panel.
             Window.lvwImages.Items(1).Selected = True
