@@ -3,6 +3,7 @@
 ''' their dialogs.
 ''' </summary>
 Public Class AdvancedModeTests
+    Inherits WindowTest
 
     Private Function OpenWindow(ByVal Closer As DialogCloser, ByVal ParamArray Files() As String) As frmAdvancedMode
         Dim Window As New frmAdvancedMode

@@ -67,3 +67,17 @@ Public Class DialogCloser
         Ticker.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' The test classes' base. xunit disposes each test's instance once the test has run, passed or
+''' failed; every window still open is disposed then, so that a failing test leaves none behind.
+''' </summary>
+Public MustInherit Class WindowTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Window As Form In New ArrayList(Application.OpenForms)
+            Window.Dispose()
+        Next
+    End Sub
+End Class

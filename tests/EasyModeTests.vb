@@ -3,6 +3,7 @@
 ''' dialogs. Its settings go to DefaultProfile.GetInstance, so each test sets all that it reads.
 ''' </summary>
 Public Class EasyModeTests
+    Inherits WindowTest
 
     Private Function OpenWizard(ByVal ParamArray Arguments() As String) As frmEasyMode
         Dim Wizard As New frmEasyMode

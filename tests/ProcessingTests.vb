@@ -5,6 +5,7 @@
 ''' files it writes.
 ''' </summary>
 Public Class ProcessingTests
+    Inherits WindowTest
 
     ''' <summary>
     ''' Runs the progress window's own processing on the images, each with its profile.
@@ -176,39 +177,41 @@ Public Class ProcessingTests
     <Fact>
     Public Sub TheDoneWindowsCloseLinkEndsTheProgram()
         Dim Folder As String = NewFolder()
-        Dim Picture As String = MakeImage(Folder, "a.png", 10, 10, Color.Red, ImageFormat.Png)
-        Dim WindowLeftToTheEnd As Boolean = False
-        ' The window's loop on a thread of its own, as Loader.Main runs it. Timers act as the user:
-        ' one presses Process, the other clicks the link once processing is done. Mono ends no
-        ' program from inside the dialog's own loop, so the window must outlive the dialog.
-        Dim Program As New Threading.Thread(Sub()
-                                                Dim Closer As New DialogCloser
-                                                Closer.CloseWhen = Function(Shown) Not TypeOf Shown Is frmProgressWindow
-                                                Dim Window As New frmAdvancedMode
-                                                Dim Start As New Timer, User As New Timer
-                                                AddHandler Start.Tick, Sub()
-                                                                           Start.Dispose()
-                                                                           Window.ListviewFunctions.AddFiles(New String() {Picture})
-                                                                           Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
-                                                                           User.Start()
-                                                                           Window.cmdProcess.PerformClick()
-                                                                       End Sub
-                                                AddHandler User.Tick, Sub()
-                                                                          Dim Progress As frmProgressWindow = Application.OpenForms.OfType(Of frmProgressWindow).FirstOrDefault
-                                                                          If Progress Is Nothing OrElse Not Progress.pnlOperationComplete.Visible Then Exit Sub
-                                                                          User.Dispose()
-                                                                          Closer.Dispose()
-                                                                          AddHandler Progress.FormClosed, Sub() WindowLeftToTheEnd = Not Window.IsDisposed
-                                                                          LinkClicked(Progress.lnkCloseApplication)
-                                                                      End Sub
-                                                Start.Start()
-                                                Application.Run(Window)
-                                            End Sub)
-        Program.SetApartmentState(Threading.ApartmentState.STA)
-        Program.IsBackground = True
-        Program.Start()
-        Assert.True(Program.Join(30000), "the program still runs")
-        Assert.True(WindowLeftToTheEnd)
+        Dim StillRunning As Boolean = False
+        ' The window's loop on the test's own thread, as Loader.Main runs it. Timers act as the user:
+        ' one presses Process, the other clicks the link once processing is done. Mono posts a loop's
+        ' quit to its main window, which Application.Exit may have destroyed already: so a loop still
+        ' running at the deadline gets a window of its own, closed at once, and the test fails.
+        Using Closer As New DialogCloser, Start As New Timer, User As New Timer, Deadline As New Timer
+            Closer.CloseWhen = Function(Shown) Not TypeOf Shown Is frmProgressWindow
+            Dim Window As New frmAdvancedMode
+            Dim Program As New ApplicationContext(Window)
+            Window.Show()
+            Window.ListviewFunctions.AddFiles(New String() {MakeImage(Folder, "a.png", 10, 10, Color.Red, ImageFormat.Png)})
+            Window.ImageProfilesList(0) = NewProfile(Folder, "%OriginalFilename% (Modified)")
+            AddHandler Start.Tick, Sub()
+                                       Start.Stop()
+                                       Window.cmdProcess.PerformClick()
+                                   End Sub
+            AddHandler User.Tick, Sub()
+                                      Dim Progress As frmProgressWindow = Application.OpenForms.OfType(Of frmProgressWindow).FirstOrDefault
+                                      If Progress Is Nothing OrElse Not Progress.pnlOperationComplete.Visible Then Exit Sub
+                                      User.Stop()
+                                      LinkClicked(Progress.lnkCloseApplication)
+                                  End Sub
+            AddHandler Deadline.Tick, Sub()
+                                          StillRunning = True
+                                          Program.MainForm = New Form
+                                          Program.MainForm.Show()
+                                          Program.MainForm.Close()
+                                      End Sub
+            Deadline.Interval = 30000
+            Start.Start()
+            User.Start()
+            Deadline.Start()
+            Application.Run(Program)
+        End Using
+        Assert.False(StillRunning, "the program still runs")
         Assert.True(File.Exists(Path.Combine(Folder, "a (Modified).png")))
     End Sub
 
@@ -252,6 +255,7 @@ End Class
 ''' every other test (TrialRunsLast), and counts on from the uses that they counted.
 ''' </summary>
 Public Class TrialTests
+    Inherits WindowTest
 
     <Fact>
     Public Sub TheTrialCountsEachRunAndRefusesTheTwentySixth()

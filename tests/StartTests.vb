@@ -2,6 +2,7 @@
 ''' The mode chooser, and the filters that change each pixel, through the program's own code.
 ''' </summary>
 Public Class StartTests
+    Inherits WindowTest
 
     <Fact>
     Public Sub ModeChooserButtonsSelectEasyAndAdvanced()
