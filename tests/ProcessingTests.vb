@@ -177,7 +177,7 @@ Public Class ProcessingTests
     <Fact>
     Public Sub TheDoneWindowsCloseLinkEndsTheProgram()
         Dim Folder As String = NewFolder()
-        Dim StillRunning As Boolean = False
+        Dim StillRunning As Boolean = False, WindowLeftToTheEnd As Boolean = False
         ' The window's loop on the test's own thread, as Loader.Main runs it. Timers act as the user:
         ' one presses Process, the other clicks the link once processing is done. Mono posts a loop's
         ' quit to its main window, which Application.Exit may have destroyed already: so a loop still
@@ -197,6 +197,7 @@ Public Class ProcessingTests
                                       Dim Progress As frmProgressWindow = Application.OpenForms.OfType(Of frmProgressWindow).FirstOrDefault
                                       If Progress Is Nothing OrElse Not Progress.pnlOperationComplete.Visible Then Exit Sub
                                       User.Stop()
+                                      AddHandler Progress.FormClosed, Sub() WindowLeftToTheEnd = Not Window.IsDisposed
                                       LinkClicked(Progress.lnkCloseApplication)
                                   End Sub
             AddHandler Deadline.Tick, Sub()
@@ -212,6 +213,7 @@ Public Class ProcessingTests
             Application.Run(Program)
         End Using
         Assert.False(StillRunning, "the program still runs")
+        Assert.True(WindowLeftToTheEnd)
         Assert.True(File.Exists(Path.Combine(Folder, "a (Modified).png")))
     End Sub
 
