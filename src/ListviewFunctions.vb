@@ -126,6 +126,7 @@ Public Class ListviewFunctions
         Try
             ListOpener = New FileStream(OpenListDialog.FileName, FileMode.Open)
             Dim OpenFormatter As New BinaryFormatter()
+            OpenFormatter.Binder = New ListTypes
             RetrievingList = DirectCast(OpenFormatter.Deserialize(ListOpener), ArrayList)
             ClearList(LView, IMGList, IMGProfileList, Statusbar, CustomStatusBarPanel, False)
 
@@ -276,6 +277,30 @@ Public Class ListviewFunctions
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' A list file may hold only what SaveList writes: the program's own settings and filters, and
+    ''' the rows with the framework types that they carry. Any other type stops the open before an
+    ''' object of it is made.
+    ''' </summary>
+    Private Class ListTypes
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Private Shared ReadOnly Allowed() As Type = {GetType(ArrayList), GetType(ListViewItem), GetType(ListViewItem.ListViewSubItem), _
+        GetType(ListViewItem.ListViewSubItem).GetNestedType("SubItemStyle", Reflection.BindingFlags.NonPublic), _
+        GetType(Font), GetType(FontStyle), GetType(GraphicsUnit), GetType(Color), GetType(RotateFlipType), GetType(CheckState)}
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each ListType As Type In Allowed
+                If Not ListType Is Nothing AndAlso ListType.FullName = typeName Then Return ListType
+            Next
+            If New Reflection.AssemblyName(assemblyName).Name = GetType(Profile).Assembly.GetName.Name Then
+                Dim OwnType As Type = GetType(Profile).Assembly.GetType(typeName)
+                If Not OwnType Is Nothing Then Return OwnType
+            End If
+            Throw New System.Runtime.Serialization.SerializationException("A list holds no " & typeName & ".")
+        End Function
+    End Class
 
     Private Function AbortThumbnailGeneration() As Boolean
         Return False 'Required. Just satisfies the "GetThumbnailImage" member

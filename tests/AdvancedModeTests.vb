@@ -122,6 +122,18 @@ Public Class AdvancedModeTests
             Assert.Equal(" Items in list: 2", Window.StatusBar.Panels(1).Text)
             Window.ListviewFunctions.AddFiles(New String() {First})
             Assert.Same(DefaultProfile.GetInstance, Window.ImageProfilesList(2))
+
+            ' A file that holds objects of another kind is refused before any of them is made.
+            Dim Foreign As String = Path.Combine(Folder, "foreign.icr")
+            Using Writer As New FileStream(Foreign, FileMode.Create)
+                Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(Writer, New ArrayList(New Object() {New ArrayList, New NotInAList}))
+            End Using
+            Closer.FileName = Foreign
+            Window.mnuFile_OpenList.PerformClick()
+            Assert.False(NotInAList.Made)
+            Assert.Equal("Invalid File Format. Unable to open list!", Closer.Messages.Last)
+            Assert.Equal(3, Window.lvwImages.Items.Count)
+            Assert.Equal(ListFile, Window.CurrentList)
             Window.Close()
         End Using
     End Sub
@@ -411,4 +423,16 @@ Public Class AdvancedModeTests
         Assert.Equal(New String() {Path.Combine(DataFolder, "icr.conf")}, Directory.GetFiles(DataFolder))
     End Sub
 
+End Class
+
+''' <summary>
+''' An object that no list holds; Made tells whether a formatter made one.
+''' </summary>
+<Serializable()> Public Class NotInAList
+    Public Shared Made As Boolean
+
+    <Runtime.Serialization.OnDeserialized()> _
+    Private Sub OnDeserialized(ByVal context As Runtime.Serialization.StreamingContext)
+        Made = True
+    End Sub
 End Class
