@@ -59,17 +59,21 @@ Public Class frmPreview
 			Dim ImageFunctionsReference As ImageFunctions = New ImageFunctions()
 			ImageFunctionsReference.GeneratePreview(MainWindowRef, ListIndex)
 
-			' The panes show 32bpp copies: Mono paints no 24bpp image (JPEG, BMP) that FromFile loaded.
 			OriginalImage = Bitmap.FromFile(MainWindowRef.lvwImages.Items(ListIndex).SubItems(6).Text)
-			imgOriginal.Image = New Bitmap(OriginalImage)
 			PreviewImage = CType(Bitmap.FromFile(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Image Converter & Resizer", "Preview.img")), System.Drawing.Bitmap)
-			imgPreview.Image = New Bitmap(PreviewImage)
 
-			pnlProgress.Visible = False
+			' The window's controls are set, and the window closed, on the window's own thread.
+			Me.Invoke(New MethodInvoker(Sub()
+											' The panes show 32bpp copies: Mono paints no 24bpp image (JPEG, BMP) that FromFile loaded.
+											imgOriginal.Image = New Bitmap(OriginalImage)
+											imgPreview.Image = New Bitmap(PreviewImage)
+											pnlProgress.Visible = False
+										End Sub))
 		Catch ex As Exception
-			MsgBox("Error Occured!" & ControlChars.NewLine & ControlChars.NewLine & "Error Details: " & ControlChars.NewLine & ex.Message, MsgBoxStyle.Critical)
+			' The message box too, as it disables the program's other windows while it shows.
+			Me.Invoke(New MethodInvoker(Sub() MsgBox("Error Occured!" & ControlChars.NewLine & ControlChars.NewLine & "Error Details: " & ControlChars.NewLine & ex.Message, MsgBoxStyle.Critical)))
 			ThreadEnded = True
-			Me.Close()
+			Me.Invoke(New MethodInvoker(AddressOf Close))
 		End Try
 	End Sub
 

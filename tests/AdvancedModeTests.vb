@@ -310,6 +310,8 @@ Public Class AdvancedModeTests
             CType(Custom.Filter_FilterList(2), IFilter).CheckedState = CheckState.Checked
             Window.ImageProfilesList(0) = Custom
             Dim Preview As New frmPreview(Window, 0)
+            ' The preview is made on a second thread, which must leave the window's controls to it.
+            Control.CheckForIllegalCrossThreadCalls = True
             Preview.Show()
             Dim Original As PictureBox = Preview.Controls.Find("imgOriginal", True).OfType(Of PictureBox).Single
             Dim Shown As PictureBox = Preview.Controls.Find("imgPreview", True).OfType(Of PictureBox).Single
@@ -318,6 +320,7 @@ Public Class AdvancedModeTests
                 Threading.Thread.Sleep(50)
                 If Shown.Image IsNot Nothing And Waited > 10 Then Exit For
             Next
+            Control.CheckForIllegalCrossThreadCalls = False
             ' What the panes paint on the screen, a JPEG's colours give or take a few.
             For Each Pane As KeyValuePair(Of PictureBox, Color) In New Dictionary(Of PictureBox, Color) From {{Original, Color.FromArgb(10, 20, 30)}, {Shown, Color.FromArgb(245, 235, 225)}}
                 Using Screen As New Bitmap(1, 1)
@@ -329,6 +332,20 @@ Public Class AdvancedModeTests
                 End Using
             Next
             Preview.Close()
+
+            ' A preview that fails says why and closes its window.
+            File.Delete(Path.Combine(Folder, "a.jpg"))
+            Control.CheckForIllegalCrossThreadCalls = True
+            Dim Failed As New frmPreview(Window, 0)
+            Failed.Show()
+            For Waited As Integer = 1 To 100
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+                If Not Failed.Visible Then Exit For
+            Next
+            Control.CheckForIllegalCrossThreadCalls = False
+            Assert.False(Failed.Visible)
+            Assert.StartsWith("Error Occured!", Closer.Messages.Last)
             Window.Close()
         End Using
     End Sub
