@@ -42,14 +42,18 @@ Public Class ImageFunctions
                     'Resizing
                     ReturnProfile.Resize_ResizeImage = DefaultProfile.GetInstance.Resize_ResizeImage
                     ReturnProfile.Resize_ImageWidth = DefaultProfile.GetInstance.Resize_ImageWidth
+                    ReturnProfile.Resize_DefineImageWidthOnly = DefaultProfile.GetInstance.Resize_DefineImageWidthOnly
                     ReturnProfile.Resize_ImageHeight = DefaultProfile.GetInstance.Resize_ImageHeight
+                    ReturnProfile.Resize_DefineImageHeightOnly = DefaultProfile.GetInstance.Resize_DefineImageHeightOnly
                     ReturnProfile.Resize_Units = DefaultProfile.GetInstance.Resize_Units
                     ReturnProfile.Resize_Settings = DefaultProfile.GetInstance.Resize_Settings
                 Else
                     'Resizing
                     ReturnProfile.Resize_ResizeImage = objCustomProfile.Resize_ResizeImage
                     ReturnProfile.Resize_ImageWidth = objCustomProfile.Resize_ImageWidth
+                    ReturnProfile.Resize_DefineImageWidthOnly = objCustomProfile.Resize_DefineImageWidthOnly
                     ReturnProfile.Resize_ImageHeight = objCustomProfile.Resize_ImageHeight
+                    ReturnProfile.Resize_DefineImageHeightOnly = objCustomProfile.Resize_DefineImageHeightOnly
                     ReturnProfile.Resize_Units = objCustomProfile.Resize_Units
                     ReturnProfile.Resize_Settings = objCustomProfile.Resize_Settings
                 End If

@@ -132,6 +132,17 @@ Public Class ProcessingTests
             End Using
             File.Delete(Path.Combine(Folder, "out.png"))
         Next
+        ' A Custom setting that gives the height alone, processed as the window does.
+        Dim ByHeight As CustomProfile = NewProfile(Folder, "by height")
+        ByHeight.Resize_ResizeImage = True
+        ByHeight.Resize_ImageHeight = 50
+        ByHeight.Resize_DefineImageWidthOnly = False
+        ByHeight.Resize_DefineImageHeightOnly = True
+        ByHeight.Resize_Settings.ConstrainProportions = True
+        Assert.Empty(Process(New String() {Source}, New Profile() {ByHeight}))
+        Using Saved As New Bitmap(Path.Combine(Folder, "by height.png"))
+            Assert.Equal(New Size(100, 50), Saved.Size)
+        End Using
         ' BMPs, and JPEGs saved without a density, report none: 96 dpi is taken for them.
         For Each Source In New String() {MakeImage(Folder, "plain.bmp", 30, 30, Color.Red, ImageFormat.Bmp), MakeImage(Folder, "plain.jpg", 30, 30, Color.Red, ImageFormat.Jpeg)}
             Dim Processor As New ImageFunctions
