@@ -262,14 +262,14 @@ Public Class ImageFunctions
             Dim SavePath As String = OutputFilePath & Path.DirectorySeparatorChar & OutputFileName
             Dim FileExtension As String
             ' Picks the first free name. For example, "photo.jpg" becomes "photo (1).jpg",
-            ' then "photo (2).jpg". The extension starts at the first dot, so "a.tar.gz"
-            ' becomes "a (1).tar.gz".
+            ' then "photo (2).jpg". The extension starts at the last dot, so "a.b.jpg"
+            ' becomes "a.b (1).jpg".
             While File.Exists(SavePath)
                 'A file already exists with this name/location
                 'Increment the count by one and try again...
                 'Does the passed filename have a file extension specified with it?
                 If OutputFileName.IndexOf(".") <> -1 Then
-                    FileExtension = OutputFileName.Substring(OutputFileName.IndexOf("."))
+                    FileExtension = OutputFileName.Substring(OutputFileName.LastIndexOf("."))
                 Else
                     FileExtension = ""
                 End If

@@ -208,12 +208,12 @@ Partial Public Class frmEasyMode
                 Dim objProfile As Profile = ImageProcessor.RetrieveProfileSettings(ImageProfilesList(intCurrentImage))
                 Dim strImagePath As String = lvwImages.Items(intCurrentImage).SubItems(6).Text
 
-                ' The name is split at its first dot, as in Advanced mode: "a.b.jpg" gives "a" and ".b.jpg".
+                ' The name is split at its last dot, as in Advanced mode: "a.b.jpg" gives "a.b" and ".jpg".
                 strFilename = IO.Path.GetFileName(strImagePath)
                 strExtension = ""
                 If strFilename.IndexOf(".") <> -1 Then
-                    strExtension = strFilename.Substring(strFilename.IndexOf("."))
-                    strFilename = strFilename.Substring(0, strFilename.IndexOf("."))
+                    strExtension = strFilename.Substring(strFilename.LastIndexOf("."))
+                    strFilename = strFilename.Substring(0, strFilename.LastIndexOf("."))
                 End If
                 prbCurrentImage.Value = 20
 

@@ -73,10 +73,10 @@ Public Class frmProgressWindow
                         strFilename = strFilename.Substring(0, strFilename.IndexOf(IO.Path.DirectorySeparatorChar))
                         strFilename = StrReverse(strFilename)
                         If strFilename.IndexOf(".") <> -1 Then
-                            ' The split is at the first dot, so "a.b.jpg" gives filename "a" and
-                            ' extension ".b.jpg".
-                            strExtension = strFilename.Substring(strFilename.IndexOf("."))
-                            strFilename = strFilename.Substring(0, strFilename.IndexOf("."))
+                            ' The split is at the last dot, so "a.b.jpg" gives filename "a.b" and
+                            ' extension ".jpg".
+                            strExtension = strFilename.Substring(strFilename.LastIndexOf("."))
+                            strFilename = strFilename.Substring(0, strFilename.LastIndexOf("."))
                         Else
                             strExtension = ""
                         End If

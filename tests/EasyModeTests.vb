@@ -105,7 +105,7 @@ Public Class EasyModeTests
 
     <Fact>
     Public Sub ProcessingWritesEachImageAndOffersItsFolders()
-        Dim First As String = MakeImage(NewFolder(), "first.png", 400, 200, Color.FromArgb(200, 100, 50), ImageFormat.Png)
+        Dim First As String = MakeImage(NewFolder(), "first.one.png", 400, 200, Color.FromArgb(200, 100, 50), ImageFormat.Png)
         Dim SecondFolder As String = NewFolder()
         Dim Second As String = MakeImage(SecondFolder, "second.bmp", 60, 180, Color.FromArgb(200, 100, 50), ImageFormat.Bmp)
         Dim Missing As String = MakeImage(SecondFolder, "missing.png", 10, 10, Color.Red, ImageFormat.Png)
@@ -136,7 +136,7 @@ Public Class EasyModeTests
             Assert.Equal(Before + 2, After)
             Assert.Equal(3, Wizard.prbTotalProgress.Value)
             Assert.Equal("Unable to open image. (missing.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
-            Using Saved As New Bitmap(Path.Combine(Path.GetDirectoryName(First), "first done.png"))
+            Using Saved As New Bitmap(Path.Combine(Path.GetDirectoryName(First), "first.one done.png"))
                 Assert.True(ImageFormat.Png.Equals(Saved.RawFormat))
                 Assert.Equal(New Size(200, 100), Saved.Size)
                 Dim Pixel As Color = Saved.GetPixel(150, 80)

@@ -83,11 +83,11 @@ Public Class ProcessingTests
     <Fact>
     Public Sub TakenNamesAreNumberedAndOverwriteReplacesTheOriginal()
         Dim Folder As String = NewFolder()
-        Dim Source As String = MakeImage(Folder, "pic.gif", 40, 30, Color.Red, ImageFormat.Gif)
+        Dim Source As String = MakeImage(Folder, "my.pic.gif", 40, 30, Color.Red, ImageFormat.Gif)
         Dim Same As CustomProfile = NewProfile("%OriginalLocation%", "")
         Assert.Empty(Process(New String() {Source, Source}, New Profile() {Same, Same}))
-        Assert.True(File.Exists(Path.Combine(Folder, "pic (Modified).gif")))
-        Using Numbered As New Bitmap(Path.Combine(Folder, "pic (Modified) (1).gif"))
+        Assert.True(File.Exists(Path.Combine(Folder, "my.pic (Modified).gif")))
+        Using Numbered As New Bitmap(Path.Combine(Folder, "my.pic (Modified) (1).gif"))
             Assert.True(ImageFormat.Gif.Equals(Numbered.RawFormat))
         End Using
 
