@@ -213,7 +213,7 @@
     Public Function ApplyFilter(Optional ByRef objGraphics As System.Drawing.Graphics = Nothing, Optional ByRef objOutputImage As System.Drawing.Bitmap = Nothing) Implements IFilter.ApplyFilter
         ' adjust the image
         ' 1. Check if we have to do anything
-        If BrightnessValue = 0 Then Exit Function
+        If BrightnessValue = 0 Then Return objOutputImage
 
         ' 2. Do the filter
         Try

@@ -35,7 +35,9 @@
 
             ' X and Y give the top-left corner of the text. A Nothing Graphics fails here and is
             ' caught below.
-            objGraphics.DrawString(Me.strText, Me.FontSettings, New SolidBrush(Me.FontColor), Me.intX, Me.intY)
+            Dim objBrush As New SolidBrush(Me.FontColor)
+            objGraphics.DrawString(Me.strText, Me.FontSettings, objBrush, Me.intX, Me.intY)
+            objBrush.Dispose()
 
         Catch exError As Exception
             ' Only the message carries over, prefixed with the filter name.
@@ -113,7 +115,7 @@
             Me.txtText.Text = "[Text-Here]" 'reset all settings to defaults.
             Me.txtX.Text = 10
             Me.txtY.Text = 10
-            Me.cmdFont.Font = New Font("Verdana", 10)
+            Me.cmdFont.Font = New Font("Verdana", 8)
             Me.cmdFontColor.ForeColor = Color.Navy
 
         End Sub
@@ -131,9 +133,9 @@
 
             Me.objParent.strText = Me.txtText.Text
             ' CInt rounds halves to even, so "10.5" gives 10 and "11.5" gives 12. Text that is not
-            ' a number throws here, after strText has already been set.
-            Me.objParent.intX = CInt(Me.txtX.Text)
-            Me.objParent.intY = CInt(Me.txtY.Text)
+            ' a number leaves that value as it was.
+            If IsNumeric(Me.txtX.Text) Then Me.objParent.intX = CInt(Me.txtX.Text)
+            If IsNumeric(Me.txtY.Text) Then Me.objParent.intY = CInt(Me.txtY.Text)
             Me.objParent.FontSettings = Me.cmdFont.Font
             Me.objParent.FontColor = Me.cmdFontColor.ForeColor
             Me.Close()

@@ -9,6 +9,8 @@ Partial Public Class Watermark
                 If Not (components Is Nothing) Then
                     components.Dispose()
                 End If
+                ' The preview holds the watermark file open until it is let go.
+                If Not imgWatermark.Image Is Nothing Then imgWatermark.Image.Dispose()
             End If
             MyBase.Dispose(disposing)
         End Sub

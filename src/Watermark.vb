@@ -44,8 +44,11 @@ Imports System.IO
             Dim objWatermark As System.Drawing.Bitmap 'This is the image which we will store as transculent
 
             ' Copying into a new Bitmap gives a 32-bit ARGB surface, so SetPixel also works when
-            ' the file is indexed, such as a GIF.
-            objWatermark = New Bitmap(Image.FromFile(Me.strWatermarkPath))
+            ' the file is indexed, such as a GIF. The image read from the file, which holds the file
+            ' open, is let go at once.
+            Dim objFile As Image = Image.FromFile(Me.strWatermarkPath)
+            objWatermark = New Bitmap(objFile)
+            objFile.Dispose()
 
             'To optimize speed, we make a new byte which will hold the value of the oppacity, so that in the loop process speeds up.
             Dim bytAlpha As Byte
@@ -124,6 +127,8 @@ Imports System.IO
             Dim Graphic As Graphics = Graphics.FromImage(objOutputImage)
             'and draw the image to the bitmap
             Graphic.DrawImage(objWatermark, intXPosition, intYPosition)
+            Graphic.Dispose()
+            objWatermark.Dispose()
 
         Catch ex As Exception
             ' The caller gets a plain Exception carrying only the message, with the filter name in
@@ -222,16 +227,19 @@ Imports System.IO
 
         Private Sub cmdChooseWatermark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseWatermark.Click
 
-            ' Errors are skipped, so a cancelled dialog or an unreadable file leaves the preview
-            ' as it was instead of raising.
+            ' A cancelled dialog changes nothing. Errors are skipped, so an unreadable file leaves
+            ' the preview as it was instead of raising.
             On Error Resume Next
 
             'Show the open dialog box
-            Me.OpenFileDialog.ShowDialog()
+            If Me.OpenFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             'Check which file was chosen
             Me.txtChooseWatermark.Text = OpenFileDialog.FileName
+            Dim objOldPreview As Image = imgWatermark.Image
             imgWatermark.Image = New Bitmap(Me.txtChooseWatermark.Text)
+            ' The earlier preview is let go once the new one shows.
+            If Not objOldPreview Is Nothing And Not objOldPreview Is imgWatermark.Image Then objOldPreview.Dispose()
         End Sub
 
         Private Sub cmdChooseTransparancyColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChooseTransparancyColor.Click

@@ -1,5 +1,6 @@
 ''' <summary>
-''' The mode chooser, and the filters that change each pixel, through the program's own code.
+''' The mode chooser, and the filters: their settings and what they do to each pixel, through the
+''' program's own code.
 ''' </summary>
 Public Class StartTests
     Inherits WindowTest
@@ -36,6 +37,7 @@ Public Class StartTests
     Public Sub BrightnessAndAdjustRGBShiftTheChannelsOfEveryPixelWithinRange()
         Dim Picture As Bitmap = Fill(7, 5, Color.FromArgb(200, 100, 50))
         Dim Brighter As New Brightness
+        Assert.Same(Picture, Brighter.ApplyFilter(Graphics.FromImage(Picture), Picture))
         Brighter.SetSettings(New ArrayList(New Object() {100}))
         Brighter.ApplyFilter(Graphics.FromImage(Picture), Picture)
         Assert.Equal(Color.FromArgb(255, 200, 150).ToArgb, Picture.GetPixel(6, 4).ToArgb)
@@ -45,6 +47,39 @@ Public Class StartTests
         Assert.Equal(Color.FromArgb(0, 210, 150).ToArgb, Picture.GetPixel(0, 0).ToArgb)
         Assert.Equal(Color.FromArgb(0, 210, 150).ToArgb, Picture.GetPixel(6, 4).ToArgb)
     End Sub
+
+    <Fact>
+    Public Sub FilterSettingsApplyOnlyWhatTheUserGave()
+        Dim Text As New DrawText
+        Dim TextSettings As Form = SettingsOf(Text)
+        TextSettings.Controls("txtX").Text = "left"
+        TextSettings.Controls("txtY").Text = "20"
+        TextSettings.Controls("cmdFontColor").ForeColor = Color.Red
+        CType(TextSettings.Controls("cmdApply"), Button).PerformClick()
+        Assert.Equal(New Integer() {10, 20}, New Integer() {Text.intX, Text.intY})
+        Assert.Equal(Color.Red, Text.FontColor)
+        Assert.True(TextSettings.IsDisposed)
+
+        ' A cancelled file dialog keeps the watermark that was chosen before.
+        Dim Mark As New Watermark
+        Mark.strWatermarkPath = MakeImage(NewFolder(), "mark.png", 4, 4, Color.Blue, ImageFormat.Png)
+        Using Closer As New DialogCloser
+            Dim MarkSettings As Form = SettingsOf(Mark)
+            CType(MarkSettings.Controls("cmdChooseWatermark"), Button).PerformClick()
+            Assert.Single(Closer.Seen)
+            CType(MarkSettings.Controls("cmdApply"), Button).PerformClick()
+        End Using
+        Assert.EndsWith("mark.png", Mark.strWatermarkPath)
+    End Sub
+
+    ''' <summary>
+    ''' The filter's settings dialog, as DisplaySettings makes it, shown without waiting on it.
+    ''' </summary>
+    Private Function SettingsOf(ByVal Filter As IFilter) As Form
+        Dim Dialog As Form = Activator.CreateInstance(Filter.GetType.GetNestedType("SettingsDialog", Reflection.BindingFlags.NonPublic), Filter)
+        Dialog.Show()
+        Return Dialog
+    End Function
 
     Private Function Fill(ByVal Width As Integer, ByVal Height As Integer, ByVal Colour As Color) As Bitmap
         Dim Picture As New Bitmap(Width, Height, PixelFormat.Format24bppRgb)
