@@ -58,9 +58,9 @@ Partial Public Class AdjustRGB
             'pnlColorPreview
             '
             Me.pnlColorPreview.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            Me.pnlColorPreview.Location = New System.Drawing.Point(10, 10)
+            Me.pnlColorPreview.Location = New System.Drawing.Point(256, 8)
             Me.pnlColorPreview.Name = "pnlColorPreview"
-            Me.pnlColorPreview.Size = New System.Drawing.Size(10, 10)
+            Me.pnlColorPreview.Size = New System.Drawing.Size(64, 16)
             Me.pnlColorPreview.TabIndex = 7
             Me.pnlColorPreview.BackColor = System.Drawing.Color.Black
             '
@@ -177,6 +177,7 @@ Partial Public Class AdjustRGB
             Me.Controls.Add(Me.cmdDefault)
             Me.Controls.Add(Me.cmdApply)
             Me.Controls.Add(Me.lblSpecify)
+            Me.Controls.Add(Me.pnlColorPreview)
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
             Me.Icon = New System.Drawing.Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.Program Icon.ico"))
             Me.MaximizeBox = False

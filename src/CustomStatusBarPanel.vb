@@ -55,7 +55,7 @@ Public Class CustomStatusBarPanel
             ' Example: Value 50, bounds 120 px, range 0 to 100 gives 50 * 120 / 100 = 60 px. "/"
             ' divides as floating point and the result is rounded to Integer. Maximum must differ
             ' from Minimum.
-            Dim width As Integer = Me.Value * sbdevent.Bounds.Width / (Me.Maximum - Me.Minimum)
+            Dim width As Integer = (Me.Value - Me.Minimum) * sbdevent.Bounds.Width / (Me.Maximum - Me.Minimum)
             Dim bb As Object = New System.Drawing.SolidBrush(Me.BackColor)
             sbdevent.Graphics.FillRectangle(bb, sbdevent.Bounds.X, sbdevent.Bounds.Y, width, sbdevent.Bounds.Height)
             bb.Dispose()

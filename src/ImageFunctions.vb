@@ -285,6 +285,7 @@ Public Class ImageFunctions
                     Dim quantizer As OctreeQuantizer = New OctreeQuantizer(255, 8)
                     Dim NewOutputImage As System.Drawing.Bitmap = quantizer.Quantize(OutputImage)
                     NewOutputImage.Save(SavePath, System.Drawing.Imaging.ImageFormat.Gif)
+                    NewOutputImage.Dispose()
                 Else
                     ' Without conversion, the output keeps the source file's own format.
                     OutputImage.Save(SavePath, InputImage.RawFormat)
@@ -296,6 +297,7 @@ Public Class ImageFunctions
                     Dim quantizer As OctreeQuantizer = New OctreeQuantizer(255, 8)
                     Dim NewOutputImage As System.Drawing.Bitmap = quantizer.Quantize(OutputImage)
                     NewOutputImage.Save(SavePath, System.Drawing.Imaging.ImageFormat.Gif)
+                    NewOutputImage.Dispose()
                 Else
                     'JPG or BMP or PNG
                     Dim myEncoderParameters As New EncoderParameters(1) 'Save Settings (used for JPEGs)
@@ -338,14 +340,14 @@ Public Class ImageFunctions
             Dim PreviewPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer"
             Dim FileName As String = "Preview.img"
             SaveImage(PreviewPath, FileName, Profile.Convert_ConvertImage, Profile.Convert_OutputFormat, Profile.Convert_JPGSettings.Quality)
-
-            ' Releases the lock on the source file and the bitmaps as soon as the preview has
-            ' been written.
-            Cleanup()
         Catch ex As Exception
             ' Keeps the inner message and adds the stage, so the caller can tell a preview
             ' failure from a batch failure.
             Throw New Exception(ex.Message & " (Preview Image)")
+        Finally
+            ' Releases the lock on the source file and the bitmaps as soon as the preview has
+            ' been written, or has failed.
+            Cleanup()
         End Try
         Return Nothing
     End Function

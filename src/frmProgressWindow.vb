@@ -49,6 +49,8 @@ Public Class frmProgressWindow
             ShowProgress(Sub() prbTotalProgress.Value = 0)
             For intCurrentImage = 0 To .lvwImages.Items.Count - 1
                 Try
+                    ' An image that fails before its name is split is listed under its own name.
+                    strFilename = .lvwImages.Items.Item(intCurrentImage).Text : strExtension = ""
                     ShowProgress(Sub() lblCurrentImage.Text = .lvwImages.Items.Item(intCurrentImage).Text)
                     ' The per-image bar rises in steps of 10 up to the designer Maximum of 80,
                     ' which is set in Finally.
@@ -206,6 +208,8 @@ Public Class frmProgressWindow
     End Sub
 
     Public Sub ProcessCompleted(ByVal sender As Object, ByVal e As EventArgs)
+        ' Once only: the worker and a click on the tray icon may both get here as processing ends.
+        If cmdCancel.Text = "&Close" Then Exit Sub
         pnlOperationComplete.Visible = True
         cmdHide.Enabled = False
         cmdCancel.Text = "&Close"

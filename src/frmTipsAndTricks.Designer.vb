@@ -72,7 +72,7 @@ Partial Class frmTipsAndTricks
 		Me.txtTip.Name = "txtTip"
 		Me.txtTip.ReadOnly = True
 		Me.txtTip.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.txtTip.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+		Me.txtTip.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
 		Me.txtTip.Size = New System.Drawing.Size(304, 120)
 		Me.txtTip.TabIndex = 31
 		Me.txtTip.Text = ""
