@@ -41,7 +41,9 @@ Public Class frmPreview
 
 		Thread = New System.Threading.Thread(AddressOf GeneratePreview)
 		Thread.Name = "GeneratePreview"
-		Thread.Start()
+		' Started once the window is up: Mono raises Load before it notes the window's thread, and
+		' until then Invoke runs the call on the thread that makes it.
+		Me.BeginInvoke(New MethodInvoker(AddressOf Thread.Start))
 	End Sub
 
 	Private Sub frmPreview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

@@ -27,7 +27,9 @@ Public Class frmProgressWindow
             NotifyIcon.Icon = Me.Icon
             Dim thrProcessImages As New Threading.Thread(AddressOf ProcessImages)
             thrProcessImages.Name = "ProcessingImages"
-            thrProcessImages.Start()
+            ' Started once the window is up: Mono raises Load before it notes the window's thread,
+            ' and until then Invoke runs the call on the thread that makes it.
+            Me.BeginInvoke(New MethodInvoker(AddressOf thrProcessImages.Start))
             AllowProcess = False
         End If
     End Sub

@@ -170,6 +170,8 @@ Public Class ProcessingTests
             Window.ImageProfilesList(1) = Window.ImageProfilesList(0)
             File.Delete(Gone)
             Dim Progress As New frmProgressWindow(Window)
+            ' The images are processed on a second thread, which must leave the window's controls to it.
+            Control.CheckForIllegalCrossThreadCalls = True
             Progress.Show()
             Dim Waited As Integer = 0
             While Progress.cmdCancel.Text <> "&Close" And Waited < 1500
@@ -177,6 +179,7 @@ Public Class ProcessingTests
                 Threading.Thread.Sleep(20)
                 Waited += 1
             End While
+            Control.CheckForIllegalCrossThreadCalls = False
             Assert.True(Progress.pnlOperationComplete.Visible)
             Assert.Equal("Unable to open image. (gone.png)", Closer.Seen.OfType(Of frmError).Single.lstErrors.Items(0))
             Assert.True(File.Exists(Path.Combine(Folder, "kept (Modified).png")))
