@@ -64,7 +64,7 @@ Public Class frmPreview
 			OriginalImage = Bitmap.FromFile(MainWindowRef.lvwImages.Items(ListIndex).SubItems(6).Text)
 			PreviewImage = CType(Bitmap.FromFile(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Image Converter & Resizer", "Preview.img")), System.Drawing.Bitmap)
 
-			' The window's controls are set, and the window closed, on the window's own thread.
+			' The window's controls are set on the window's own thread.
 			Me.Invoke(New MethodInvoker(Sub()
 											' The panes show 32bpp copies: Mono paints no 24bpp image (JPEG, BMP) that FromFile loaded.
 											imgOriginal.Image = New Bitmap(OriginalImage)
@@ -72,7 +72,7 @@ Public Class frmPreview
 											pnlProgress.Visible = False
 										End Sub))
 		Catch ex As Exception
-			' The message box too, as it disables the program's other windows while it shows.
+			' The message box and the closing too: the box disables the program's other windows while it shows.
 			Me.Invoke(New MethodInvoker(Sub() MsgBox("Error Occured!" & ControlChars.NewLine & ControlChars.NewLine & "Error Details: " & ControlChars.NewLine & ex.Message, MsgBoxStyle.Critical)))
 			ThreadEnded = True
 			Me.Invoke(New MethodInvoker(AddressOf Close))

@@ -62,14 +62,15 @@ Public Class StartTests
 
         ' A cancelled file dialog keeps the watermark that was chosen before.
         Dim Mark As New Watermark
-        Mark.strWatermarkPath = MakeImage(NewFolder(), "mark.png", 4, 4, Color.Blue, ImageFormat.Png)
+        Dim Chosen As String = MakeImage(NewFolder(), "mark.png", 4, 4, Color.Blue, ImageFormat.Png)
+        Mark.strWatermarkPath = Chosen
         Using Closer As New DialogCloser
             Dim MarkSettings As Form = SettingsOf(Mark)
             CType(MarkSettings.Controls("cmdChooseWatermark"), Button).PerformClick()
             Assert.Single(Closer.Seen)
             CType(MarkSettings.Controls("cmdApply"), Button).PerformClick()
         End Using
-        Assert.EndsWith("mark.png", Mark.strWatermarkPath)
+        Assert.Equal(Chosen, Mark.strWatermarkPath)
     End Sub
 
     ''' <summary>
