@@ -6,7 +6,7 @@ Partial Public Class frmAdvancedMode
     Inherits System.Windows.Forms.Form
 
 #Region " On Window Load & Closing"
-    Private Sub MainWindow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAdvancedMode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.Program Icon.ico"))
         Me.MinimumSize = New System.Drawing.Size(New System.Drawing.Point(576, 542))
         ' The custom panel replaces the third status bar panel, so the status bar must already
@@ -30,17 +30,17 @@ Partial Public Class frmAdvancedMode
     ''' <summary>
     ''' Deletes every file in the per-user data folder except icr.conf, which holds the trial
     ''' counter. Deleting it would block processing: with the file gone and pSize already in the
-    ''' registry, cmdProcess_Click treats the trial as expired. Errors are swallowed, such as a
+    ''' registry, CheckTrial treats the trial as expired. Errors are swallowed, such as a
     ''' missing folder or a locked file, so the window still closes. A failure part-way through the
     ''' loop leaves the remaining files in place.
     ''' </summary>
-    Private Sub frmMainWindow_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmAdvancedMode_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         Try
-            Dim sTempFileDir As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
-            Dim sTempFiles() As IO.FileInfo = sTempFileDir.GetFiles
+            Dim TempFileDir As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Image Converter & Resizer")
+            Dim TempFiles() As IO.FileInfo = TempFileDir.GetFiles
             Dim i As Integer
-            For i = 0 To sTempFiles.Length - 1
-                If sTempFiles(i).Name <> "icr.conf" Then sTempFiles(i).Delete()
+            For i = 0 To TempFiles.Length - 1
+                If TempFiles(i).Name <> "icr.conf" Then TempFiles(i).Delete()
             Next
         Catch
             'Do Nothing
@@ -77,7 +77,7 @@ Partial Public Class frmAdvancedMode
         ListviewFunctions.SaveList(False)
     End Sub
 
-    Private Sub mnuFile_OpenSaveListAs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_SaveListAs.Click
+    Private Sub mnuFile_SaveListAs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_SaveListAs.Click
         ListviewFunctions.SaveList(True)
     End Sub
 #End Region
