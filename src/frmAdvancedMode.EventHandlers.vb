@@ -61,9 +61,8 @@ Partial Public Class frmAdvancedMode
     End Sub
 
     Public Sub mnuFile_NewList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFile_NewList.Click
-        ' Style 32 + 4 is a question icon with Yes/No buttons. Answering No leaves the list and
-        ' its title unchanged.
-        If MsgBox("Are you sure you would like to create a new list?", 32 + 4) = MsgBoxResult.No Then Exit Sub
+        ' Answering No leaves the list and its title unchanged.
+        If MsgBox("Are you sure you would like to create a new list?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ListviewFunctions.ClearList(False)
         CurrentList = "<Untitled List>"
         Me.Text = "Image Converter & Resizer - " & CurrentList
@@ -125,7 +124,7 @@ Partial Public Class frmAdvancedMode
     Public Shared Sub CheckForUpdate()
         ' A failure to start the browser is ignored, as in frmWelcome.
         On Error Resume Next
-        If MsgBox("You will be directed to our website, where you can find the latest version information." & vbCrLf & "Please, make sure that you are connected to the internet." & vbCrLf & vbCrLf & "Click the ""Ok"" button to visit our website, or click the ""Cancel"" button to close this dialog.", 32 + 1, "Check for Update") = MsgBoxResult.Ok Then
+        If MsgBox("You will be directed to our website, where you can find the latest version information." & vbCrLf & "Please, make sure that you are connected to the internet." & vbCrLf & vbCrLf & "Click the ""Ok"" button to visit our website, or click the ""Cancel"" button to close this dialog.", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Check for Update") = MsgBoxResult.Ok Then
             'Load website here!
             Process.Start("http://www.velsator.example/?page=icr.update&version=1.2")
         End If
@@ -215,8 +214,7 @@ Partial Public Class frmAdvancedMode
     End Sub
 
     Private Sub lvwImages_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwImages.KeyDown
-        ' Key code 46 is the Delete key.
-        If e.KeyCode = 46 Then ListviewFunctions.RemoveItems()
+        If e.KeyCode = Keys.Delete Then ListviewFunctions.RemoveItems()
     End Sub
 
     Private Sub lvwImages_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvwImages.DragEnter
@@ -352,7 +350,7 @@ Partial Public Class frmAdvancedMode
 
         ' The tip appears once, and only if ChangeViewMode actually left the resize panel visible.
         If RegistryFunctions.LoadSetting("TIP_Resize", True, "Software\Image Converter & Resizer\Settings", False) = True And pnlResize.Visible = True Then
-            MsgBox("To retain the proportions of your image, you can enable the ""Constrain Proportions"" option." & vbCrLf & "You can enable this option by clicking on the ""Settings"" button." & vbCrLf & vbCrLf & "With this feature you can either specify the height or width of your image." & vbCrLf & "The other one will be calculated automatically.", 64, "TIP: Constrain Proportions")
+            MsgBox("To retain the proportions of your image, you can enable the ""Constrain Proportions"" option." & vbCrLf & "You can enable this option by clicking on the ""Settings"" button." & vbCrLf & vbCrLf & "With this feature you can either specify the height or width of your image." & vbCrLf & "The other one will be calculated automatically.", MsgBoxStyle.Information, "TIP: Constrain Proportions")
             RegistryFunctions.SaveSetting("TIP_Resize", "False", 0, "", "Software\Image Converter & Resizer\Settings", False, False)
         End If
     End Sub
