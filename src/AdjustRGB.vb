@@ -73,17 +73,17 @@ Imports System.Drawing.Imaging
 
                     'add any offset and clip the resulting values to 
                     'values between 0 and 255
-                    rgbArray(2) = CInt(rgbArray(2) + intRed)
+                    rgbArray(2) = rgbArray(2) + intRed
                     ' Clamping keeps the byte cast valid: 200 + 100 becomes 255, and 20 - 50
                     ' becomes 0.
                     rgbArray(2) = Math.Max(rgbArray(2), 0)
                     rgbArray(2) = Math.Min(rgbArray(2), 255)
 
-                    rgbArray(1) = CInt(rgbArray(1) + intGreen)
+                    rgbArray(1) = rgbArray(1) + intGreen
                     rgbArray(1) = Math.Max(rgbArray(1), 0)
                     rgbArray(1) = Math.Min(rgbArray(1), 255)
 
-                    rgbArray(0) = CInt(rgbArray(0) + intBlue)
+                    rgbArray(0) = rgbArray(0) + intBlue
                     rgbArray(0) = Math.Max(rgbArray(0), 0)
                     rgbArray(0) = Math.Min(rgbArray(0), 255)
 

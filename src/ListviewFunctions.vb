@@ -132,8 +132,7 @@ Public Class ListviewFunctions
 
             IMGProfileList = DirectCast(RetrievingList(0), ArrayList)
 
-            Dim ItemsToPass(LView.Items.Count) As ListViewItem
-            ItemsToPass = DirectCast(RetrievingList(1), ListViewItem())
+            Dim ItemsToPass() As ListViewItem = DirectCast(RetrievingList(1), ListViewItem())
             Dim i As Integer
 
             For i = 0 To ItemsToPass.Length - 2
@@ -190,7 +189,7 @@ Public Class ListviewFunctions
                 .ShowDialog()
                 If .FileName = "" Then Exit Sub
 
-                Filenames = DirectCast(.FileNames, String())
+                Filenames = .FileNames
 
             End If
 
@@ -261,7 +260,7 @@ Public Class ListviewFunctions
         CustomStatusBarPanel.Value = 0
         Statusbar.Panels(1).Text = " Items in list: " & CStr(LView.Items.Count)
 
-        If LView.Items.Count = 0 = False And SelectItem = True Then
+        If LView.Items.Count <> 0 And SelectItem = True Then
             LView.SelectedItems.Clear()
             LView.Items(LView.Items.Count - 1).Selected = True
             LView.Items(LView.Items.Count - 1).EnsureVisible()
@@ -441,14 +440,14 @@ Public Class ListviewFunctions
 
     Public Sub ShowFileProperties(ByVal Filepath As String)
 
-        Dim FileInformation As ShellExec.SHELLEXECUTEINFO, Status As Integer
+        Dim FileInformation As ShellExec.SHELLEXECUTEINFO
 
         FileInformation.cbSize = Len(FileInformation)
         FileInformation.fMask = &H44C
         FileInformation.lpVerb = "properties"
         FileInformation.lpFile = Filepath
 
-        Status = ShellExec.ShellExecuteEx(FileInformation)
+        ShellExec.ShellExecuteEx(FileInformation)
 
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class frmAdvancedMode
 #Region " On Window Load & Closing"
     Private Sub frmAdvancedMode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = New Icon(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Image_Converter_and_Resizer.Program Icon.ico"))
-        Me.MinimumSize = New System.Drawing.Size(New System.Drawing.Point(576, 542))
+        Me.MinimumSize = New System.Drawing.Size(576, 542)
         ' The custom panel replaces the third status bar panel, so the status bar must already
         ' have at least three panels.
         CustomStatusBarPanel = New CustomStatusBarPanel(StatusBar)
@@ -227,9 +227,7 @@ Partial Public Class frmAdvancedMode
 
     Private Sub lvwImages_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvwImages.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            Dim todrop() As String
-            todrop = e.Data.GetData(DataFormats.FileDrop)
-            ListviewFunctions.AddFiles(todrop)
+            ListviewFunctions.AddFiles(e.Data.GetData(DataFormats.FileDrop))
         End If
     End Sub
 #End Region

@@ -93,11 +93,11 @@ Public Class frmPreview
 	Private Sub pnlOriginal_Scroll(ByVal sender As Object) Handles pnlOriginal.Scroll
 		' AutoScrollPosition reads back as negative offsets but is set with positive ones, so the
 		' values are negated to keep both panels scrolled to the same spot.
-		pnlPreview.AutoScrollPosition = New Drawing.Point(-pnlOriginal.AutoScrollPosition.X, 0 - pnlOriginal.AutoScrollPosition.Y)
+		pnlPreview.AutoScrollPosition = New Drawing.Point(-pnlOriginal.AutoScrollPosition.X, -pnlOriginal.AutoScrollPosition.Y)
 	End Sub
 
 	Private Sub pnlPreview_Scroll(ByVal sender As Object) Handles pnlPreview.Scroll
-		pnlOriginal.AutoScrollPosition = New Drawing.Point(-pnlPreview.AutoScrollPosition.X, 0 - pnlPreview.AutoScrollPosition.Y)
+		pnlOriginal.AutoScrollPosition = New Drawing.Point(-pnlPreview.AutoScrollPosition.X, -pnlPreview.AutoScrollPosition.Y)
 	End Sub
 
 	Private Sub frmPreview_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

@@ -73,8 +73,7 @@ Public Class frmWelcome
 	Private Sub lnkWebsite_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkWebsite.LinkClicked
 		' A failure to start the browser is ignored and the form stays open.
 		On Error Resume Next
-		Dim BrowserStart As Process
-		BrowserStart = Process.Start("http://www.velsator.com")
+		Process.Start("http://www.velsator.com")
 	End Sub
 
 End Class
