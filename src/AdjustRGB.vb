@@ -58,7 +58,7 @@ Imports System.Drawing.Imaging
 
             ' This is the padding at the end of each row. For example, width 10 uses 30 bytes;
             ' with a stride of 32 the pointer skips 2 bytes.
-            Dim stride As Integer = pixelData.Stride - (objOutputImage.Width * 3)
+            Dim padding As Integer = pixelData.Stride - (objOutputImage.Width * 3)
 
             Dim rgbArray(3) As Integer
 
@@ -96,7 +96,7 @@ Imports System.Drawing.Imaging
                     scan0 = CType(scan0.ToInt64() + 3, IntPtr)
                 Next
                 'move to the next line in the image
-                scan0 = CType(scan0.ToInt64 + stride, IntPtr)
+                scan0 = CType(scan0.ToInt64 + padding, IntPtr)
             Next
 
             objOutputImage.UnlockBits(pixelData)
@@ -109,11 +109,11 @@ Imports System.Drawing.Imaging
 
     Function GetSettings() As System.Collections.ArrayList Implements IFilter.GetSettings
         ' The order Red, Green, Blue must match the indexes SetSettings reads.
-        Dim X As New ArrayList
-        X.Add(intRed)
-        X.Add(intGreen)
-        X.Add(intBlue)
-        Return X
+        Dim objSettings As New ArrayList
+        objSettings.Add(intRed)
+        objSettings.Add(intGreen)
+        objSettings.Add(intBlue)
+        Return objSettings
     End Function
 
     Function SetSettings(ByVal SettingsList As System.Collections.ArrayList) As Object Implements IFilter.SetSettings

@@ -136,7 +136,7 @@
             Me.cmdCancel.TabIndex = 13
             Me.cmdCancel.Text = "Cancel"
             '
-            'Test
+            'SettingsDialog
             '
             Me.CancelButton = Me.cmdCancel
             Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
@@ -150,7 +150,7 @@
             Me.Controls.Add(Me.tbAdjust)
             Me.MaximizeBox = False
             Me.MinimizeBox = False
-            Me.Name = "Test"
+            Me.Name = "SettingsDialog"
             Me.Text = "Brightness - Settings"
             Me.ShowInTaskbar = False
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -201,9 +201,9 @@
 
     Public Function DisplaySettings() As Object Implements IFilter.DisplaySettings
         ' show the settings dialog
-        Dim dlgAdjutBrightness As New SettingsDialog(Me)
-        dlgAdjutBrightness.ShowDialog()
-        dlgAdjutBrightness.Dispose()
+        Dim dlgAdjustBrightness As New SettingsDialog(Me)
+        dlgAdjustBrightness.ShowDialog()
+        dlgAdjustBrightness.Dispose()
     End Function
 
     ''' <summary>

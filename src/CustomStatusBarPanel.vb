@@ -56,9 +56,9 @@ Public Class CustomStatusBarPanel
             ' divides as floating point and the result is rounded to Integer. Maximum must differ
             ' from Minimum.
             Dim width As Integer = (Me.Value - Me.Minimum) * sbdevent.Bounds.Width / (Me.Maximum - Me.Minimum)
-            Dim bb As Object = New System.Drawing.SolidBrush(Me.BackColor)
-            sbdevent.Graphics.FillRectangle(bb, sbdevent.Bounds.X, sbdevent.Bounds.Y, width, sbdevent.Bounds.Height)
-            bb.Dispose()
+            Dim BarBrush As New System.Drawing.SolidBrush(Me.BackColor)
+            sbdevent.Graphics.FillRectangle(BarBrush, sbdevent.Bounds.X, sbdevent.Bounds.Y, width, sbdevent.Bounds.Height)
+            BarBrush.Dispose()
         End If
     End Sub
 End Class

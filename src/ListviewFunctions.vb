@@ -173,7 +173,7 @@ Public Class ListviewFunctions
         Dim errors(-1) As String
         Dim TheBitmap As Bitmap
         Dim Fileinfo As FileInfo
-        Dim FilesUBound As Integer
+        Dim FileIndex As Integer
 
         Using OpeningFile As New OpenFileDialog
 
@@ -201,12 +201,12 @@ Public Class ListviewFunctions
 
         Dim Thumb As System.Drawing.Image
 
-        For FilesUBound = 0 To Filenames.Length - 1
+        For FileIndex = 0 To Filenames.Length - 1
 
             Try
 
-                Fileinfo = New FileInfo(Filenames(FilesUBound))
-                CustomStatusBarPanel.Value = FilesUBound + 1
+                Fileinfo = New FileInfo(Filenames(FileIndex))
+                CustomStatusBarPanel.Value = FileIndex + 1
                 Application.DoEvents()
 
                 Dim ListviewItem As New Windows.Forms.ListViewItem(fileinfo.Name)
@@ -268,8 +268,8 @@ Public Class ListviewFunctions
 
         If errors.Length <> 0 Then
             Dim ErrorsFound As New frmError
-            For FilesUBound = 0 To errors.Length - 1
-                ErrorsFound.lstErrors.Items.Add(errors(FilesUBound))
+            For FileIndex = 0 To errors.Length - 1
+                ErrorsFound.lstErrors.Items.Add(errors(FileIndex))
             Next
             ErrorsFound.ShowDialog()
             ErrorsFound.Dispose()
@@ -311,7 +311,7 @@ Public Class ListviewFunctions
         Using SelectingDirectory As New FolderBrowserDialog
         SelectingDirectory.Description = "Browse to the directory that contains your images..." & vbNewLine & "Supported Filetypes: BMP, JPG, GIF, TIFF, PNG, ICO"
 
-        Dim DirectoryInformation As DirectoryInfo, FilesUBound As Integer, fileinfo As FileInfo
+        Dim DirectoryInformation As DirectoryInfo, FileIndex As Integer, fileinfo As FileInfo
 
         If DirectoryPath = "" Then
 
@@ -330,9 +330,9 @@ Public Class ListviewFunctions
         Dim Files As FileInfo() = DirectoryInformation.GetFiles()
         Dim ListofFiles() As String
 
-        For FilesUBound = 0 To Files.Length - 1
+        For FileIndex = 0 To Files.Length - 1
 
-            fileinfo = Files(FilesUBound)
+            fileinfo = Files(FileIndex)
             If LCase(fileinfo.Extension) = ".bmp" Or LCase(fileinfo.Extension) = ".dib" Or _
             LCase(fileinfo.Extension) = ".jpg" Or LCase(fileinfo.Extension) = ".jpe" Or LCase(fileinfo.Extension) = ".jpeg" Or _
             LCase(fileinfo.Extension) = ".jfif" Or LCase(fileinfo.Extension) = ".gif" Or LCase(fileinfo.Extension) = ".tif" Or _

@@ -9,40 +9,40 @@ Public Class RegistryFunctions
     ''' Returns DefaultValue when the key path or value is missing, or when any read fails.
     ''' </summary>
     Public Shared Function LoadSetting(ByVal Key As String, ByVal DefaultValue As Object, Optional ByVal RegistryPath As String = "Software\Image Converter & Resizer\Settings", Optional ByVal ClassesRoot As Boolean = False) As Object
-        Dim TempKey As Object
+        Dim SettingValue As Object
         Try
-            Dim ddd As RegistryKey
+            Dim RegKey As RegistryKey
             If ClassesRoot = True Then
-                ddd = Registry.ClassesRoot.OpenSubKey(RegistryPath, False)
+                RegKey = Registry.ClassesRoot.OpenSubKey(RegistryPath, False)
             Else
-                ddd = Registry.CurrentUser.OpenSubKey(RegistryPath, False)
+                RegKey = Registry.CurrentUser.OpenSubKey(RegistryPath, False)
             End If
             Try
-                ' If the key path is missing, ddd is Nothing, and the call throws into the
+                ' If the key path is missing, RegKey is Nothing, and the call throws into the
                 ' inner Catch, which returns the default.
-                TempKey = ddd.GetValue(Key, DefaultValue)
+                SettingValue = RegKey.GetValue(Key, DefaultValue)
             Catch
-                TempKey = DefaultValue
-                Return TempKey
+                SettingValue = DefaultValue
+                Return SettingValue
             End Try
             ' For a numeric default, a stored value that is not numeric is replaced by the
             ' default.
             If IsNumeric(CStr(DefaultValue)) Then
-                If Not IsNumeric(CStr(TempKey)) Then
-                    TempKey = DefaultValue
+                If Not IsNumeric(CStr(SettingValue)) Then
+                    SettingValue = DefaultValue
                 End If
             ElseIf DefaultValue = "True" Or DefaultValue = "False" Then
                 Try
-                    TempKey = CBool(TempKey)
+                    SettingValue = CBool(SettingValue)
                 Catch
-                    TempKey = DefaultValue
+                    SettingValue = DefaultValue
                 End Try
             End If
-            ddd.Close()
+            RegKey.Close()
         Catch
-            TempKey = DefaultValue
+            SettingValue = DefaultValue
         End Try
-        Return TempKey
+        Return SettingValue
     End Function
 
     ''' <summary>
@@ -50,34 +50,34 @@ Public Class RegistryFunctions
     ''' already exist.
     ''' </summary>
     Public Shared Sub SaveSetting(ByVal Key As String, Optional ByVal StringValue As String = "", Optional ByVal DWORDValue As Integer = 0, Optional ByVal CreateSubKey As String = "", Optional ByVal RegistryPath As String = "Software\Image Converter & Resizer\Settings", Optional ByVal ClassesRoot As Boolean = False, Optional ByVal LocalMachine As Boolean = False)
-        Dim ddd As RegistryKey
+        Dim RegKey As RegistryKey
         ' Runs outside the Try, so it always ensures the default settings path exists under
         ' the current user, and a failure here reaches the caller.
-        ddd = Registry.CurrentUser.OpenSubKey("Software", True)
-        ddd.CreateSubKey("Image Converter & Resizer\Settings")
+        RegKey = Registry.CurrentUser.OpenSubKey("Software", True)
+        RegKey.CreateSubKey("Image Converter & Resizer\Settings")
         Try
             If ClassesRoot = True Then
-                ddd = Registry.ClassesRoot.OpenSubKey(RegistryPath, True)
+                RegKey = Registry.ClassesRoot.OpenSubKey(RegistryPath, True)
             ElseIf LocalMachine = True Then
-                ddd = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
+                RegKey = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
             Else
-                ddd = Registry.CurrentUser.OpenSubKey(RegistryPath, True)
+                RegKey = Registry.CurrentUser.OpenSubKey(RegistryPath, True)
             End If
             ' When CreateSubKey is given, only the subkey is created and no value is written.
             If CreateSubKey <> "" Then
-                ddd.CreateSubKey(CreateSubKey)
+                RegKey.CreateSubKey(CreateSubKey)
             Else
                 ' An empty StringValue writes DWORDValue as an integer instead, so an empty
                 ' string can never be stored.
                 If StringValue <> "" Then
-                    ddd.SetValue(Key, StringValue)
+                    RegKey.SetValue(Key, StringValue)
                 Else
-                    ddd.SetValue(Key, DWORDValue)
+                    RegKey.SetValue(Key, DWORDValue)
                 End If
             End If
             ' Any failure in this block is swallowed, including a missing path under the
             ' chosen root.
-            ddd.Close()
+            RegKey.Close()
         Catch
         End Try
     End Sub

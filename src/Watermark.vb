@@ -144,15 +144,15 @@ Imports System.IO
     Public Function GetSettings() As System.Collections.ArrayList Implements IFilter.GetSettings
         ' The order is path, colour, opacity, location. SetSettings reads the same indexes, so
         ' both must change together.
-        Dim temp As New ArrayList
+        Dim objSettings As New ArrayList
 
         'Add custom data to arraylist 
-        temp.Add(Me.strWatermarkPath)
-        temp.Add(Me.clrTransparancyColor)
-        temp.Add(Me.intOppacity)
-        temp.Add(Me.intWatermarkLocation)
+        objSettings.Add(Me.strWatermarkPath)
+        objSettings.Add(Me.clrTransparancyColor)
+        objSettings.Add(Me.intOppacity)
+        objSettings.Add(Me.intWatermarkLocation)
 
-        Return temp
+        Return objSettings
     End Function
 
     'Set the settings
