@@ -28,7 +28,7 @@ Partial Public Class frmProgressWindow
     Friend WithEvents imgHeaderBackground As System.Windows.Forms.PictureBox
     Friend WithEvents imgHeaderIcon As System.Windows.Forms.PictureBox
     Friend WithEvents cmdHide As System.Windows.Forms.Button
-    Friend WithEvents Ford As System.Windows.Forms.Button
+    Friend WithEvents FocusButton As System.Windows.Forms.Button
     Friend WithEvents lblUsesLeft As System.Windows.Forms.Label
     Friend WithEvents lblHeaderSubtext As System.Windows.Forms.Label
     Friend WithEvents lblHeader As System.Windows.Forms.Label
@@ -53,7 +53,7 @@ Partial Public Class frmProgressWindow
         Me.cmdHide = New System.Windows.Forms.Button
         Me.lblHeaderSubtext = New System.Windows.Forms.Label
         Me.lblHeader = New System.Windows.Forms.Label
-        Me.Ford = New System.Windows.Forms.Button
+        Me.FocusButton = New System.Windows.Forms.Button
         Me.lblUsesLeft = New System.Windows.Forms.Label
         Me.pnlOperationComplete = New System.Windows.Forms.Panel
         Me.lnkCloseApplication = New System.Windows.Forms.LinkLabel
@@ -164,14 +164,14 @@ Partial Public Class frmProgressWindow
         Me.lblHeader.TabIndex = 8
         Me.lblHeader.Text = "Processing Images..."
         '
-        'Ford
+        'FocusButton
         '
-        Me.Ford.Location = New System.Drawing.Point(120, 312)
-        Me.Ford.Name = "Ford"
-        Me.Ford.Size = New System.Drawing.Size(152, 28)
-        Me.Ford.TabIndex = 5
-        Me.Ford.Text = "Focus"
-        Me.Ford.Visible = False
+        Me.FocusButton.Location = New System.Drawing.Point(120, 312)
+        Me.FocusButton.Name = "FocusButton"
+        Me.FocusButton.Size = New System.Drawing.Size(152, 28)
+        Me.FocusButton.TabIndex = 5
+        Me.FocusButton.Text = "Focus"
+        Me.FocusButton.Visible = False
         '
         'lblUsesLeft
         '
@@ -258,7 +258,7 @@ Partial Public Class frmProgressWindow
         Me.Controls.Add(Me.lnkMoreInfo)
         Me.Controls.Add(Me.pnlOperationComplete)
         Me.Controls.Add(Me.lblUsesLeft)
-        Me.Controls.Add(Me.Ford)
+        Me.Controls.Add(Me.FocusButton)
         Me.Controls.Add(Me.cmdHide)
         Me.Controls.Add(Me.lblHeaderSubtext)
         Me.Controls.Add(Me.lblHeader)
